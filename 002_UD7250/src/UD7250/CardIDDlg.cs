@@ -1,0 +1,125 @@
+using System;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace UD7250
+{
+    public partial class CardIDDlg : Form
+    {
+        /// <summary>
+        /// Disposed with the form by DisposeComponents; null means there is nothing to dispose.
+        /// </summary>
+        private ComboBox cbID;
+        private Label label1;
+        private Button btnOK;
+        private Button btmCANCEL;
+        private Container components;
+        
+        public CardIDDlg()
+        {
+            try
+            {
+                this.InitializeComponent();
+            }
+            catch
+            {
+                // If InitializeComponent throws, the partly built form is disposed before
+                // rethrowing so controls already created are released.
+                base.Dispose(true);
+                throw;
+            }
+        }
+
+        private void DisposeComponents()
+        {
+            Container container = this.components;
+            if (container == null)
+                return;
+            container.Dispose();
+        }
+
+        private void InitializeComponent()
+        {
+            this.cbID = new ComboBox();
+            this.label1 = new Label();
+            this.btnOK = new Button();
+            this.btmCANCEL = new Button();
+            this.SuspendLayout();
+            this.cbID.FormattingEnabled = true;
+            this.cbID.Location = new Point(145, 36);
+            this.cbID.Name = "cbID";
+            this.cbID.Size = new Size(108, 21);
+            this.cbID.TabIndex = 0;
+            this.label1.AutoSize = true;
+            this.label1.Font = new Font("Microsoft Sans Serif", 9.75f, FontStyle.Regular, GraphicsUnit.Point, (byte)0);
+            this.label1.Location = new Point(41, 37);
+            this.label1.Name = "label1";
+            this.label1.Size = new Size(88, 16);
+            this.label1.TabIndex = 1;
+            this.label1.Text = "Card Number";
+            this.btnOK.Enabled = false;
+            this.btnOK.Location = new Point(44, 81);
+            this.btnOK.Name = "btnOK";
+            this.btnOK.Size = new Size(75, 31);
+            this.btnOK.TabIndex = 2;
+            this.btnOK.Text = "OPEN";
+            this.btnOK.UseVisualStyleBackColor = true;
+            this.btnOK.Click += new EventHandler(this.btnOK_Click);
+            this.btmCANCEL.DialogResult = DialogResult.Cancel;
+            this.btmCANCEL.Location = new Point(163, 81);
+            this.btmCANCEL.Name = "btmCANCEL";
+            this.btmCANCEL.Size = new Size(75, 31);
+            this.btmCANCEL.TabIndex = 3;
+            this.btmCANCEL.Text = "EXIT";
+            this.btmCANCEL.UseVisualStyleBackColor = true;
+            this.btmCANCEL.Click += new EventHandler(this.btmCANCEL_Click);
+            this.AcceptButton = this.btnOK;
+            this.AutoScaleDimensions = new SizeF(6f, 13f);
+            this.AutoScaleMode = AutoScaleMode.Font;
+            this.CancelButton = this.btmCANCEL;
+            this.ClientSize = new Size(292, 136);
+            this.Controls.Add((Control)this.btmCANCEL);
+            this.Controls.Add((Control)this.btnOK);
+            this.Controls.Add((Control)this.label1);
+            this.Controls.Add((Control)this.cbID);
+            this.FormBorderStyle = FormBorderStyle.FixedDialog;
+            this.MaximizeBox = false;
+            this.MinimizeBox = false;
+            this.Name = "CardIDDlg";
+            this.ShowInTaskbar = false;
+            this.StartPosition = FormStartPosition.CenterScreen;
+            this.Text = "FENVEVIA U7250";
+            this.TopMost = true;
+            this.Load += new EventHandler(this.CardIDDlg_Load);
+            this.ResumeLayout(false);
+            this.PerformLayout();
+        }
+
+        /// <summary>
+        /// EXIT is also the CancelButton, so Esc closes the form the same way.
+        /// </summary>
+        private void btmCANCEL_Click(object sender, EventArgs e) => this.Close();
+
+        protected override void Dispose(bool disposing)
+        {
+            if (!disposing)
+            {
+                base.Dispose(false);
+            }
+            else
+            {
+                try
+                {
+                    this.DisposeComponents();
+                }
+                finally
+                {
+                    // This is in finally so the base form is disposed even when disposing the
+                    // container throws.
+                    base.Dispose(true);
+                }
+            }
+        }
+    }
+}
