@@ -160,7 +160,7 @@ Public Class Form1
                 dwUINT = dwUINT Or &HFF000000UI
             End If
             UIntCastInt(dwUINT, dwINT)
-            ptItem(dwIndex).Y = dwINT * YY + Midline
+            ptItem(dwIndex).Y = Midline - dwINT * YY
         Next
         gr.DrawLines(Pens.LightGreen, ptItem)
 
@@ -171,7 +171,7 @@ Public Class Form1
                 dwUINT = dwUINT Or &HFF000000UI
             End If
             UIntCastInt(dwUINT, dwINT)
-            ptItem(dwIndex).Y = dwINT * YY + Midline
+            ptItem(dwIndex).Y = Midline - dwINT * YY
         Next
         gr.DrawLines(Pens.Blue, ptItem)
 
@@ -182,7 +182,7 @@ Public Class Form1
                 dwUINT = dwUINT Or &HFF000000UI
             End If
             UIntCastInt(dwUINT, dwINT)
-            ptItem(dwIndex).Y = dwINT * YY + Midline
+            ptItem(dwIndex).Y = Midline - dwINT * YY
         Next
         gr.DrawLines(Pens.Red, ptItem)
 
