@@ -157,7 +157,9 @@ Public Class Form1
             idx = ChanIndex * dwDataByte ' offset for each channel
 
             ' The sample is read as signed, so a reading of 0 sits on the centre line.
-            Yvalue = Marshal.ReadInt16(AiBuf, idx)      ' buffer data variable
+            Dim hAiBuf As GCHandle = GCHandle.Alloc(AiBuf, GCHandleType.Pinned)
+            Yvalue = Marshal.ReadInt16(hAiBuf.AddrOfPinnedObject(), idx)      ' buffer data variable
+            hAiBuf.Free()
             newPointArray(0).Y = CSng(YBias - (Yvalue * YScale))
 
             If (wIndex_X > 0) Then      ' wIndex_X =0 means the new point is the first point.  No line can be drawn with only one point
