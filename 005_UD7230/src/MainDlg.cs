@@ -208,6 +208,15 @@ namespace UD7230
 		/// </summary>
 		private System.ComponentModel.IContainer components = null;
         private bool DoCOSCallback = false;
+        private IntPtr hEvent; // cos event, polled by tmCOS
+
+        public MainDlg()
+        {
+            InitializeComponent();
+
+            // Kept in a field so the delegate lives as long as the form.
+            COSEvent = new COSCallbackDelegate(COSCallback);
+        }
 
 		/// <summary>
 		/// Clean up any resources being used.
@@ -2626,6 +2635,291 @@ namespace UD7230
             nValue |= (uint)(DIFtrEn0.Checked ? 1 : 0);
             Module1.UD_DI_Control(Module1.bg, 0, nValue);
         }
+
+        private void btnReadPort_Click(object sender, System.EventArgs e)
+        {
+            uint nValue;
+            Module1.UD_DO_ReadPort(Module1.bg, 0, out nValue);
+            DORF.Checked = ((nValue >> 15) & 1) != 0;
+            DORE.Checked = ((nValue >> 14) & 1) != 0;
+            DORD.Checked = ((nValue >> 13) & 1) != 0;
+            DORC.Checked = ((nValue >> 12) & 1) != 0;
+            DORB.Checked = ((nValue >> 11) & 1) != 0;
+            DORA.Checked = ((nValue >> 10) & 1) != 0;
+            DOR9.Checked = ((nValue >> 9) & 1) != 0;
+            DOR8.Checked = ((nValue >> 8) & 1) != 0;
+            DOR7.Checked = ((nValue >> 7) & 1) != 0;
+            DOR6.Checked = ((nValue >> 6) & 1) != 0;
+            DOR5.Checked = ((nValue >> 5) & 1) != 0;
+            DOR4.Checked = ((nValue >> 4) & 1) != 0;
+            DOR3.Checked = ((nValue >> 3) & 1) != 0;
+            DOR2.Checked = ((nValue >> 2) & 1) != 0;
+            DOR1.Checked = ((nValue >> 1) & 1) != 0;
+            DOR0.Checked = ((nValue >> 0) & 1) != 0;
+        }
+
+        private void btnReadLine_Click(object sender, System.EventArgs e)
+        {
+            ushort[] DOBit = new ushort[16];
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 0, out DOBit[0]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 1, out DOBit[1]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 2, out DOBit[2]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 3, out DOBit[3]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 4, out DOBit[4]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 5, out DOBit[5]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 6, out DOBit[6]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 7, out DOBit[7]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 8, out DOBit[8]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 9, out DOBit[9]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 10, out DOBit[10]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 11, out DOBit[11]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 12, out DOBit[12]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 13, out DOBit[13]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 14, out DOBit[14]);
+            Module1.UD_DO_ReadLine(Module1.bg, 0, 15, out DOBit[15]);
+            DORF.Checked = DOBit[15] != 0;
+            DORE.Checked = DOBit[14] != 0;
+            DORD.Checked = DOBit[13] != 0;
+            DORC.Checked = DOBit[12] != 0;
+            DORB.Checked = DOBit[11] != 0;
+            DORA.Checked = DOBit[10] != 0;
+            DOR9.Checked = DOBit[9] != 0;
+            DOR8.Checked = DOBit[8] != 0;
+            DOR7.Checked = DOBit[7] != 0;
+            DOR6.Checked = DOBit[6] != 0;
+            DOR5.Checked = DOBit[5] != 0;
+            DOR4.Checked = DOBit[4] != 0;
+            DOR3.Checked = DOBit[3] != 0;
+            DOR2.Checked = DOBit[2] != 0;
+            DOR1.Checked = DOBit[1] != 0;
+            DOR0.Checked = DOBit[0] != 0;
+        }
+
+        private void btnCtrData0_Click(object sender, System.EventArgs e)
+        {
+            uint RisingEdgeCount;
+            double Freq;
+            Module1.UD_CTR_ReadRisingEdgeCounter(Module1.bg, 0, out RisingEdgeCount);
+            Module1.UD_CTR_ReadFrequency(Module1.bg, 0, out Freq);
+            tbRisnum0.Text = RisingEdgeCount.ToString();
+            tbFreq0.Text = Freq.ToString();
+        }
+
+        private void btnCtrData1_Click(object sender, System.EventArgs e)
+        {
+            uint RisingEdgeCount;
+            double Freq;
+            Module1.UD_CTR_ReadRisingEdgeCounter(Module1.bg, 1, out RisingEdgeCount);
+            Module1.UD_CTR_ReadFrequency(Module1.bg, 1, out Freq);
+            tbRisnum1.Text = RisingEdgeCount.ToString();
+            tbFreq1.Text = Freq.ToString();
+        }
+
+        private void btnDOSetInitPtn_Click(object sender, System.EventArgs e)
+        {
+            uint nValue = (uint)(DOSetInitPtnF.Checked ? 1 : 0) << 15;
+            nValue |= (uint)(DOSetInitPtnE.Checked ? 1 : 0) << 14;
+            nValue |= (uint)(DOSetInitPtnD.Checked ? 1 : 0) << 13;
+            nValue |= (uint)(DOSetInitPtnC.Checked ? 1 : 0) << 12;
+            nValue |= (uint)(DOSetInitPtnB.Checked ? 1 : 0) << 11;
+            nValue |= (uint)(DOSetInitPtnA.Checked ? 1 : 0) << 10;
+            nValue |= (uint)(DOSetInitPtn9.Checked ? 1 : 0) << 9;
+            nValue |= (uint)(DOSetInitPtn8.Checked ? 1 : 0) << 8;
+            nValue |= (uint)(DOSetInitPtn7.Checked ? 1 : 0) << 7;
+            nValue |= (uint)(DOSetInitPtn6.Checked ? 1 : 0) << 6;
+            nValue |= (uint)(DOSetInitPtn5.Checked ? 1 : 0) << 5;
+            nValue |= (uint)(DOSetInitPtn4.Checked ? 1 : 0) << 4;
+            nValue |= (uint)(DOSetInitPtn3.Checked ? 1 : 0) << 3;
+            nValue |= (uint)(DOSetInitPtn2.Checked ? 1 : 0) << 2;
+            nValue |= (uint)(DOSetInitPtn1.Checked ? 1 : 0) << 1;
+            nValue |= (uint)(DOSetInitPtn0.Checked ? 1 : 0);
+            Module1.UD_DO_SetInitPattern(Module1.bg, 0, nValue);
+        }
+
+        private void btnDOGetInitPtn_Click(object sender, System.EventArgs e)
+        {
+            uint nValue;
+            Module1.UD_DO_GetInitPattern(Module1.bg, 0, out nValue);
+            DOGetInitPtnF.Checked = ((nValue >> 15) & 1) != 0;
+            DOGetInitPtnE.Checked = ((nValue >> 14) & 1) != 0;
+            DOGetInitPtnD.Checked = ((nValue >> 13) & 1) != 0;
+            DOGetInitPtnC.Checked = ((nValue >> 12) & 1) != 0;
+            DOGetInitPtnB.Checked = ((nValue >> 11) & 1) != 0;
+            DOGetInitPtnA.Checked = ((nValue >> 10) & 1) != 0;
+            DOGetInitPtn9.Checked = ((nValue >> 9) & 1) != 0;
+            DOGetInitPtn8.Checked = ((nValue >> 8) & 1) != 0;
+            DOGetInitPtn7.Checked = ((nValue >> 7) & 1) != 0;
+            DOGetInitPtn6.Checked = ((nValue >> 6) & 1) != 0;
+            DOGetInitPtn5.Checked = ((nValue >> 5) & 1) != 0;
+            DOGetInitPtn4.Checked = ((nValue >> 4) & 1) != 0;
+            DOGetInitPtn3.Checked = ((nValue >> 3) & 1) != 0;
+            DOGetInitPtn2.Checked = ((nValue >> 2) & 1) != 0;
+            DOGetInitPtn1.Checked = ((nValue >> 1) & 1) != 0;
+            DOGetInitPtn0.Checked = ((nValue >> 0) & 1) != 0;
+        }
+
+        private void btnDIReadPort_Click(object sender, System.EventArgs e)
+        {
+            uint nValue;
+            Module1.UD_DI_ReadPort(Module1.bg, 0, out nValue);
+            DIF.Checked = ((nValue >> 15) & 1) != 0;
+            DIE.Checked = ((nValue >> 14) & 1) != 0;
+            DID.Checked = ((nValue >> 13) & 1) != 0;
+            DIC.Checked = ((nValue >> 12) & 1) != 0;
+            DIB.Checked = ((nValue >> 11) & 1) != 0;
+            DIA.Checked = ((nValue >> 10) & 1) != 0;
+            DI9.Checked = ((nValue >> 9) & 1) != 0;
+            DI8.Checked = ((nValue >> 8) & 1) != 0;
+            DI7.Checked = ((nValue >> 7) & 1) != 0;
+            DI6.Checked = ((nValue >> 6) & 1) != 0;
+            DI5.Checked = ((nValue >> 5) & 1) != 0;
+            DI4.Checked = ((nValue >> 4) & 1) != 0;
+            DI3.Checked = ((nValue >> 3) & 1) != 0;
+            DI2.Checked = ((nValue >> 2) & 1) != 0;
+            DI1.Checked = ((nValue >> 1) & 1) != 0;
+            DI0.Checked = ((nValue >> 0) & 1) != 0;
+        }
+
+        private void btnDIReadLine_Click(object sender, System.EventArgs e)
+        {
+            ushort[] DIBit = new ushort[16];
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 0, out DIBit[0]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 1, out DIBit[1]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 2, out DIBit[2]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 3, out DIBit[3]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 4, out DIBit[4]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 5, out DIBit[5]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 6, out DIBit[6]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 7, out DIBit[7]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 8, out DIBit[8]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 9, out DIBit[9]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 10, out DIBit[10]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 11, out DIBit[11]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 12, out DIBit[12]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 13, out DIBit[13]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 14, out DIBit[14]);
+            Module1.UD_DI_ReadLine(Module1.bg, 0, 15, out DIBit[15]);
+            DIF.Checked = DIBit[15] != 0;
+            DIE.Checked = DIBit[14] != 0;
+            DID.Checked = DIBit[13] != 0;
+            DIC.Checked = DIBit[12] != 0;
+            DIB.Checked = DIBit[11] != 0;
+            DIA.Checked = DIBit[10] != 0;
+            DI9.Checked = DIBit[9] != 0;
+            DI8.Checked = DIBit[8] != 0;
+            DI7.Checked = DIBit[7] != 0;
+            DI6.Checked = DIBit[6] != 0;
+            DI5.Checked = DIBit[5] != 0;
+            DI4.Checked = DIBit[4] != 0;
+            DI3.Checked = DIBit[3] != 0;
+            DI2.Checked = DIBit[2] != 0;
+            DI1.Checked = DIBit[1] != 0;
+            DI0.Checked = DIBit[0] != 0;
+        }
+
+        private void btnCheckCOS_Click(object sender, System.EventArgs e)
+        {
+            if (!tmCOS.Enabled)
+            {
+                uint nValue = (uint)(DIMskF.Checked ? 1 : 0) << 15;
+                nValue |= (uint)(DIMskE.Checked ? 1 : 0) << 14;
+                nValue |= (uint)(DIMskD.Checked ? 1 : 0) << 13;
+                nValue |= (uint)(DIMskC.Checked ? 1 : 0) << 12;
+                nValue |= (uint)(DIMskB.Checked ? 1 : 0) << 11;
+                nValue |= (uint)(DIMskA.Checked ? 1 : 0) << 10;
+                nValue |= (uint)(DIMsk9.Checked ? 1 : 0) << 9;
+                nValue |= (uint)(DIMsk8.Checked ? 1 : 0) << 8;
+                nValue |= (uint)(DIMsk7.Checked ? 1 : 0) << 7;
+                nValue |= (uint)(DIMsk6.Checked ? 1 : 0) << 6;
+                nValue |= (uint)(DIMsk5.Checked ? 1 : 0) << 5;
+                nValue |= (uint)(DIMsk4.Checked ? 1 : 0) << 4;
+                nValue |= (uint)(DIMsk3.Checked ? 1 : 0) << 3;
+                nValue |= (uint)(DIMsk2.Checked ? 1 : 0) << 2;
+                nValue |= (uint)(DIMsk1.Checked ? 1 : 0) << 1;
+                nValue |= (uint)(DIMsk0.Checked ? 1 : 0);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, nValue, out hEvent, false);
+                tmCOS.Enabled = true;
+                lbCOSLatchCount.Text = "0";
+                btnCheckCOS.Text = "Checking...";
+                btnCheckCOS.FlatStyle = FlatStyle.Flat;
+                btnCOSCallback.Enabled = false;
+            }
+            else
+            {
+                tmCOS.Enabled = false;
+                btnCheckCOS.Text = "Check COS w/ Timer";
+                btnCheckCOS.FlatStyle = FlatStyle.Standard;
+                btnCOSCallback.Enabled = true;
+                IntPtr HandleZero;
+                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, 0, out HandleZero, false);
+            }
+        }
+
+        private void tmCOS_Tick(object sender, System.EventArgs e)
+        {
+            uint COSData;
+            if (Module1.WaitForSingleObject(hEvent, 0) == 0)
+            {
+                Module1.UD_DI_GetCOSLatchData32(Module1.bg, 0, out COSData);
+                COSLatchDataF.Checked = ((COSData >> 15) & 1) != 0;
+                COSLatchDataE.Checked = ((COSData >> 14) & 1) != 0;
+                COSLatchDataD.Checked = ((COSData >> 13) & 1) != 0;
+                COSLatchDataC.Checked = ((COSData >> 12) & 1) != 0;
+                COSLatchDataB.Checked = ((COSData >> 11) & 1) != 0;
+                COSLatchDataA.Checked = ((COSData >> 10) & 1) != 0;
+                COSLatchData9.Checked = ((COSData >> 9) & 1) != 0;
+                COSLatchData8.Checked = ((COSData >> 8) & 1) != 0;
+                COSLatchData7.Checked = ((COSData >> 7) & 1) != 0;
+                COSLatchData6.Checked = ((COSData >> 6) & 1) != 0;
+                COSLatchData5.Checked = ((COSData >> 5) & 1) != 0;
+                COSLatchData4.Checked = ((COSData >> 4) & 1) != 0;
+                COSLatchData3.Checked = ((COSData >> 3) & 1) != 0;
+                COSLatchData2.Checked = ((COSData >> 2) & 1) != 0;
+                COSLatchData1.Checked = ((COSData >> 1) & 1) != 0;
+                COSLatchData0.Checked = ((COSData >> 0) & 1) != 0;
+                lbCOSLatchCount.Text = (UInt32.Parse(lbCOSLatchCount.Text, System.Globalization.NumberStyles.None) + 1).ToString();
+            }
+        }
+
+        private void btnCOSCallback_Click(object sender, System.EventArgs e)
+        {
+            if (!DoCOSCallback)
+            {
+                uint nValue = (uint)(DIMskF.Checked ? 1 : 0) << 15;
+                nValue |= (uint)(DIMskE.Checked ? 1 : 0) << 14;
+                nValue |= (uint)(DIMskD.Checked ? 1 : 0) << 13;
+                nValue |= (uint)(DIMskC.Checked ? 1 : 0) << 12;
+                nValue |= (uint)(DIMskB.Checked ? 1 : 0) << 11;
+                nValue |= (uint)(DIMskA.Checked ? 1 : 0) << 10;
+                nValue |= (uint)(DIMsk9.Checked ? 1 : 0) << 9;
+                nValue |= (uint)(DIMsk8.Checked ? 1 : 0) << 8;
+                nValue |= (uint)(DIMsk7.Checked ? 1 : 0) << 7;
+                nValue |= (uint)(DIMsk6.Checked ? 1 : 0) << 6;
+                nValue |= (uint)(DIMsk5.Checked ? 1 : 0) << 5;
+                nValue |= (uint)(DIMsk4.Checked ? 1 : 0) << 4;
+                nValue |= (uint)(DIMsk3.Checked ? 1 : 0) << 3;
+                nValue |= (uint)(DIMsk2.Checked ? 1 : 0) << 2;
+                nValue |= (uint)(DIMsk1.Checked ? 1 : 0) << 1;
+                nValue |= (uint)(DIMsk0.Checked ? 1 : 0);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, nValue, out hEvent, false);
+                Module1.UD_DIO_INT_EventMessage(Module1.bg, 1, hEvent, IntPtr.Zero, 0, COSEvent);
+                lbCOSLatchCount.Text = "0";
+                btnCOSCallback.Text = "Checking...";
+                btnCOSCallback.FlatStyle = FlatStyle.Flat;
+                btnCheckCOS.Enabled = false;
+                DoCOSCallback = true;
+            }
+            else
+            {
+                IntPtr HandleZero;
+                Module1.UD_DIO_INT_EventMessage(Module1.bg, 0, IntPtr.Zero, IntPtr.Zero, 0, COSEvent);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, 0, out HandleZero, false);
+                btnCOSCallback.Text = "Check COS w/ Callback";
+                btnCOSCallback.FlatStyle = FlatStyle.Standard;
+                btnCheckCOS.Enabled = true;
+                DoCOSCallback = false;
+            }
+        }
         
         //COS Event CallBack function.
         private void COSCallback()
@@ -2635,6 +2929,32 @@ namespace UD7230
             // callback never updates them directly. Invoke throws if the form's handle is not yet
             // created or has been disposed.
             Invoke(new MethodInvoker(DisplayCOSData));
+        }
+
+        private void DisplayCOSData()
+        {
+            uint COSData;
+            Module1.UD_DI_GetCOSLatchData32(Module1.bg, 0, out COSData);
+            COSLatchDataF.Checked = ((COSData >> 15) & 1) != 0;
+            COSLatchDataE.Checked = ((COSData >> 14) & 1) != 0;
+            COSLatchDataD.Checked = ((COSData >> 13) & 1) != 0;
+            COSLatchDataC.Checked = ((COSData >> 12) & 1) != 0;
+            COSLatchDataB.Checked = ((COSData >> 11) & 1) != 0;
+            COSLatchDataA.Checked = ((COSData >> 10) & 1) != 0;
+            COSLatchData9.Checked = ((COSData >> 9) & 1) != 0;
+            COSLatchData8.Checked = ((COSData >> 8) & 1) != 0;
+            COSLatchData7.Checked = ((COSData >> 7) & 1) != 0;
+            COSLatchData6.Checked = ((COSData >> 6) & 1) != 0;
+            COSLatchData5.Checked = ((COSData >> 5) & 1) != 0;
+            COSLatchData4.Checked = ((COSData >> 4) & 1) != 0;
+            COSLatchData3.Checked = ((COSData >> 3) & 1) != 0;
+            COSLatchData2.Checked = ((COSData >> 2) & 1) != 0;
+            COSLatchData1.Checked = ((COSData >> 1) & 1) != 0;
+            COSLatchData0.Checked = ((COSData >> 0) & 1) != 0;
+            lbCOSLatchCount.Text = (UInt32.Parse(lbCOSLatchCount.Text, System.Globalization.NumberStyles.None) + 1).ToString();
+            // Registered again for the next change while callback mode is on.
+            if (DoCOSCallback)
+                Module1.UD_DIO_INT_EventMessage(Module1.bg, 1, hEvent, IntPtr.Zero, 0, COSEvent);
         }
     }
 }
