@@ -2,6 +2,7 @@ using System;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
+using _2401Poll;
 
 namespace UD7250
 {
@@ -100,6 +101,41 @@ namespace UD7250
         /// EXIT is also the CancelButton, so Esc closes the form the same way.
         /// </summary>
         private void btmCANCEL_Click(object sender, EventArgs e) => this.Close();
+
+        /// <summary>
+        /// Lists the card IDs of the USB-7250 modules (type 5) that the scan finds; OPEN is
+        /// enabled once one is listed.
+        /// </summary>
+        private void CardIDDlg_Load(object sender, EventArgs e)
+        {
+            USBDAQ_DEVICE[] AvailModules = new USBDAQ_DEVICE[8];
+            ushort ModuleNum;
+            UD_ERR udErr;
+
+            udErr = Module1.UD_Device_Scan(out ModuleNum, AvailModules);
+            for (int i = 0; i < ModuleNum; i++)
+            {
+                if (AvailModules[i].wModuleType == 5)
+                    this.cbID.Items.Add(AvailModules[i].wCardID);
+            }
+            if (this.cbID.Items.Count > 0)
+            {
+                this.cbID.SelectedIndex = 0;
+                this.btnOK.Enabled = true;
+            }
+        }
+
+        /// <summary>
+        /// Registers the chosen card, runs MainDlg on it, then releases the card and closes.
+        /// </summary>
+        private void btnOK_Click(object sender, EventArgs e)
+        {
+            Module1.fi = (ushort)Module1.UD_Register_Card(5, Convert.ToUInt16(this.cbID.SelectedItem));
+            this.Hide();
+            new MainDlg().ShowDialog();
+            Module1.UD_Release_Card(Module1.fi);
+            this.Close();
+        }
 
         protected override void Dispose(bool disposing)
         {

@@ -15,6 +15,10 @@ namespace UD7250
         /// code still has a pointer to it.
         /// </summary>
         COSCallbackDelegate COSEvent;
+        /// <summary>
+        /// The change-of-state event that UD_DI_SetCOSInterrupt32 hands back.
+        /// </summary>
+        IntPtr hEvent;
 
         private CheckBox RelayControl0;
         private CheckBox RelayControl1;
@@ -147,6 +151,12 @@ namespace UD7250
         /// Tracks whether callback-driven COS watching is active.
         /// </summary>
         private bool DoCOSCallback;
+
+        public MainDlg()
+        {
+            InitializeComponent();
+            COSEvent = new COSCallbackDelegate(COSCallback);
+        }
 
         /// <summary>
         /// The parameter is marshalled as a one-byte bool. Components are disposed only on an
@@ -1770,7 +1780,7 @@ namespace UD7250
             // TryParse limits the value to 0..65535; the label suggests 1..65535, but 0 is still
             // accepted and sent. Text that is empty, negative or too large fails the parse and the
             // box is cleared with nothing sent. The unit is 1/48 MHz, so 48 gives one microsecond.
-            if ( ushort.TryParse( tbCtr0MinPW.Text, out minPW ) )
+            if ( ushort.TryParse( tbCtr0MinPW.Text, System.Globalization.NumberStyles.None, null, out minPW ) )
             {
                 udErr = Module1.UD_CTR_SetupMinPulseWidth(Module1.fi, 0, minPW);
             }
@@ -1785,7 +1795,7 @@ namespace UD7250
             UD_ERR udErr;
 
             // Same parse rules and units as counter 0.
-            if ( ushort.TryParse( tbCtr1MinPW.Text, out minPW ) )
+            if ( ushort.TryParse( tbCtr1MinPW.Text, System.Globalization.NumberStyles.None, null, out minPW ) )
             {
                 udErr = Module1.UD_CTR_SetupMinPulseWidth(Module1.fi, 1, minPW);
             }
@@ -1800,7 +1810,7 @@ namespace UD7250
             UD_ERR udErr;
 
             // Same 0..65535 parse rule; one width applies to the whole DI port.
-            if (ushort.TryParse(tbDIMinPW.Text, out minPW))
+            if (ushort.TryParse(tbDIMinPW.Text, System.Globalization.NumberStyles.None, null, out minPW))
             {
                 udErr = Module1.UD_DI_SetupMinPulseWidth(Module1.fi, minPW);
             }
@@ -1835,5 +1845,227 @@ namespace UD7250
             // gone.
             this.Invoke((MethodInvoker) DisplayCOSData);				
 		}
+        private void btnReadPort_Click(object sender, System.EventArgs e)
+        {
+            uint readPortValue;
+            UD_ERR udErr;
+
+            // Bit n of the port value is shown in RelayStatus n.
+            udErr = Module1.UD_DO_ReadPort(Module1.fi, 0, out readPortValue);
+            RelayStatus7.Checked = Convert.ToBoolean((readPortValue >> 7) & 0x1);
+            RelayStatus6.Checked = Convert.ToBoolean((readPortValue >> 6) & 0x1);
+            RelayStatus5.Checked = Convert.ToBoolean((readPortValue >> 5) & 0x1);
+            RelayStatus4.Checked = Convert.ToBoolean((readPortValue >> 4) & 0x1);
+            RelayStatus3.Checked = Convert.ToBoolean((readPortValue >> 3) & 0x1);
+            RelayStatus2.Checked = Convert.ToBoolean((readPortValue >> 2) & 0x1);
+            RelayStatus1.Checked = Convert.ToBoolean((readPortValue >> 1) & 0x1);
+            RelayStatus0.Checked = Convert.ToBoolean((readPortValue >> 0) & 0x1);
+        }
+        private void btnReadLine_Click(object sender, System.EventArgs e)
+        {
+            ushort[] readLineValue = new ushort[8];
+            UD_ERR udErr;
+
+            // One relay per call; any nonzero line value shows as on.
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 0, out readLineValue[0]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 1, out readLineValue[1]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 2, out readLineValue[2]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 3, out readLineValue[3]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 4, out readLineValue[4]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 5, out readLineValue[5]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 6, out readLineValue[6]);
+            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 7, out readLineValue[7]);
+            RelayStatus7.Checked = readLineValue[7] != 0;
+            RelayStatus6.Checked = readLineValue[6] != 0;
+            RelayStatus5.Checked = readLineValue[5] != 0;
+            RelayStatus4.Checked = readLineValue[4] != 0;
+            RelayStatus3.Checked = readLineValue[3] != 0;
+            RelayStatus2.Checked = readLineValue[2] != 0;
+            RelayStatus1.Checked = readLineValue[1] != 0;
+            RelayStatus0.Checked = readLineValue[0] != 0;
+        }
+        private void btnCtrData0_Click(object sender, System.EventArgs e)
+        {
+            uint risingEdgeCount;
+            double frequency;
+            UD_ERR udErr;
+
+            udErr = Module1.UD_CTR_ReadRisingEdgeCounter(Module1.fi, 0, out risingEdgeCount);
+            udErr = Module1.UD_CTR_ReadFrequency(Module1.fi, 0, out frequency);
+            tbRisnum0.Text = risingEdgeCount.ToString();
+            tbFreq0.Text = frequency.ToString();
+        }
+        private void btnCtrData1_Click(object sender, System.EventArgs e)
+        {
+            uint risingEdgeCount;
+            double frequency;
+            UD_ERR udErr;
+
+            udErr = Module1.UD_CTR_ReadRisingEdgeCounter(Module1.fi, 1, out risingEdgeCount);
+            udErr = Module1.UD_CTR_ReadFrequency(Module1.fi, 1, out frequency);
+            tbRisnum1.Text = risingEdgeCount.ToString();
+            tbFreq1.Text = frequency.ToString();
+        }
+        private void btnDOSetInitPtn_Click(object sender, System.EventArgs e)
+        {
+            uint initPattern = 0;
+            UD_ERR udErr;
+
+            // Bit n comes from DOSetInitPtn n, as in Write Port.
+            initPattern |= Convert.ToUInt32(DOSetInitPtn7.Checked) << 7;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn6.Checked) << 6;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn5.Checked) << 5;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn4.Checked) << 4;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn3.Checked) << 3;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn2.Checked) << 2;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn1.Checked) << 1;
+            initPattern |= Convert.ToUInt32(DOSetInitPtn0.Checked) << 0;
+            udErr = Module1.UD_DO_SetInitPattern(Module1.fi, 0, initPattern);
+        }
+        private void btnDOGetInitPtn_Click(object sender, System.EventArgs e)
+        {
+            uint initPattern;
+            UD_ERR udErr;
+
+            udErr = Module1.UD_DO_GetInitPattern(Module1.fi, 0, out initPattern);
+            DOGetInitPtn7.Checked = Convert.ToBoolean((initPattern >> 7) & 0x1);
+            DOGetInitPtn6.Checked = Convert.ToBoolean((initPattern >> 6) & 0x1);
+            DOGetInitPtn5.Checked = Convert.ToBoolean((initPattern >> 5) & 0x1);
+            DOGetInitPtn4.Checked = Convert.ToBoolean((initPattern >> 4) & 0x1);
+            DOGetInitPtn3.Checked = Convert.ToBoolean((initPattern >> 3) & 0x1);
+            DOGetInitPtn2.Checked = Convert.ToBoolean((initPattern >> 2) & 0x1);
+            DOGetInitPtn1.Checked = Convert.ToBoolean((initPattern >> 1) & 0x1);
+            DOGetInitPtn0.Checked = Convert.ToBoolean((initPattern >> 0) & 0x1);
+        }
+        private void btnDIReadPort_Click(object sender, System.EventArgs e)
+        {
+            uint readPortValue;
+            UD_ERR udErr;
+
+            udErr = Module1.UD_DI_ReadPort(Module1.fi, 0, out readPortValue);
+            DI7.Checked = Convert.ToBoolean((readPortValue >> 7) & 0x1);
+            DI6.Checked = Convert.ToBoolean((readPortValue >> 6) & 0x1);
+            DI5.Checked = Convert.ToBoolean((readPortValue >> 5) & 0x1);
+            DI4.Checked = Convert.ToBoolean((readPortValue >> 4) & 0x1);
+            DI3.Checked = Convert.ToBoolean((readPortValue >> 3) & 0x1);
+            DI2.Checked = Convert.ToBoolean((readPortValue >> 2) & 0x1);
+            DI1.Checked = Convert.ToBoolean((readPortValue >> 1) & 0x1);
+            DI0.Checked = Convert.ToBoolean((readPortValue >> 0) & 0x1);
+        }
+        private void btnDIReadLine_Click(object sender, System.EventArgs e)
+        {
+            ushort[] readLineValue = new ushort[8];
+            UD_ERR udErr;
+
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 0, out readLineValue[0]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 1, out readLineValue[1]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 2, out readLineValue[2]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 3, out readLineValue[3]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 4, out readLineValue[4]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 5, out readLineValue[5]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 6, out readLineValue[6]);
+            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 7, out readLineValue[7]);
+            DI7.Checked = readLineValue[7] != 0;
+            DI6.Checked = readLineValue[6] != 0;
+            DI5.Checked = readLineValue[5] != 0;
+            DI4.Checked = readLineValue[4] != 0;
+            DI3.Checked = readLineValue[3] != 0;
+            DI2.Checked = readLineValue[2] != 0;
+            DI1.Checked = readLineValue[1] != 0;
+            DI0.Checked = readLineValue[0] != 0;
+        }
+        private uint COSMask()
+        {
+            uint mask = 0;
+
+            // Bit n comes from DIMsk n.
+            mask |= Convert.ToUInt32(DIMsk7.Checked) << 7;
+            mask |= Convert.ToUInt32(DIMsk6.Checked) << 6;
+            mask |= Convert.ToUInt32(DIMsk5.Checked) << 5;
+            mask |= Convert.ToUInt32(DIMsk4.Checked) << 4;
+            mask |= Convert.ToUInt32(DIMsk3.Checked) << 3;
+            mask |= Convert.ToUInt32(DIMsk2.Checked) << 2;
+            mask |= Convert.ToUInt32(DIMsk1.Checked) << 1;
+            mask |= Convert.ToUInt32(DIMsk0.Checked) << 0;
+            return mask;
+        }
+        private void btnCheckCOS_Click(object sender, System.EventArgs e)
+        {
+            IntPtr nullHandle;
+            UD_ERR udErr;
+
+            // The first press arms timer polling and the second disarms it; the callback button is
+            // disabled meanwhile. tmCOS ticks at the default 100 ms.
+            if (!tmCOS.Enabled)
+            {
+                udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, COSMask(), out hEvent, false);
+                tmCOS.Enabled = true;
+                lbCOSLatchCount.Text = "0";
+                btnCheckCOS.Text = "Checking...";
+                btnCheckCOS.FlatStyle = FlatStyle.Flat;
+                btnCOSCallback.Enabled = false;
+                return;
+            }
+            tmCOS.Enabled = false;
+            btnCheckCOS.Text = "Check COS w/ Timer";
+            btnCheckCOS.FlatStyle = FlatStyle.Standard;
+            btnCOSCallback.Enabled = true;
+            udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, 0, out nullHandle, false);
+        }
+        private void tmCOS_Tick(object sender, System.EventArgs e)
+        {
+            // A zero time-out never blocks; the latch is read only when the event is signaled.
+            // DoCOSCallback is false here, so DisplayCOSData registers no callback.
+            if (Module1.WaitForSingleObject(hEvent, 0) == Module1.WAIT_OBJECT_0)
+            {
+                DisplayCOSData();
+            }
+        }
+        private void btnCOSCallback_Click(object sender, System.EventArgs e)
+        {
+            IntPtr nullHandle = IntPtr.Zero;
+            UD_ERR udErr;
+
+            // Arming sets the COS mask, then registers the callback (mode 1); disarming
+            // unregisters it (mode 0), then clears the mask.
+            if (!DoCOSCallback)
+            {
+                udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, COSMask(), out hEvent, false);
+                udErr = Module1.UD_DIO_INT_EventMessage(Module1.fi, 1, hEvent, nullHandle, 0, COSEvent);
+                lbCOSLatchCount.Text = "0";
+                btnCOSCallback.Text = "Checking...";
+                btnCOSCallback.FlatStyle = FlatStyle.Flat;
+                btnCheckCOS.Enabled = false;
+                DoCOSCallback = true;
+                return;
+            }
+            udErr = Module1.UD_DIO_INT_EventMessage(Module1.fi, 0, nullHandle, nullHandle, 0, COSEvent);
+            udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, 0, out nullHandle, false);
+            btnCOSCallback.Text = "Check COS w/ Callback";
+            btnCOSCallback.FlatStyle = FlatStyle.Standard;
+            btnCheckCOS.Enabled = true;
+            DoCOSCallback = false;
+        }
+        private void DisplayCOSData()
+        {
+            uint latchData;
+            UD_ERR udErr;
+
+            udErr = Module1.UD_DI_GetCOSLatchData32(Module1.fi, 0, out latchData);
+            COSLatchData7.Checked = Convert.ToBoolean((latchData >> 7) & 0x1);
+            COSLatchData6.Checked = Convert.ToBoolean((latchData >> 6) & 0x1);
+            COSLatchData5.Checked = Convert.ToBoolean((latchData >> 5) & 0x1);
+            COSLatchData4.Checked = Convert.ToBoolean((latchData >> 4) & 0x1);
+            COSLatchData3.Checked = Convert.ToBoolean((latchData >> 3) & 0x1);
+            COSLatchData2.Checked = Convert.ToBoolean((latchData >> 2) & 0x1);
+            COSLatchData1.Checked = Convert.ToBoolean((latchData >> 1) & 0x1);
+            COSLatchData0.Checked = Convert.ToBoolean((latchData >> 0) & 0x1);
+            lbCOSLatchCount.Text = (uint.Parse(lbCOSLatchCount.Text) + 1).ToString();
+            // The callback serves one change only, so it is registered again while armed.
+            if (DoCOSCallback)
+            {
+                udErr = Module1.UD_DIO_INT_EventMessage(Module1.fi, 1, hEvent, IntPtr.Zero, 0, COSEvent);
+            }
+        }
     }
 }
