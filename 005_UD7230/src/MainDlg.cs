@@ -2821,23 +2821,7 @@ namespace UD7230
         {
             if (!tmCOS.Enabled)
             {
-                uint nValue = (uint)(DIMskF.Checked ? 1 : 0) << 15;
-                nValue |= (uint)(DIMskE.Checked ? 1 : 0) << 14;
-                nValue |= (uint)(DIMskD.Checked ? 1 : 0) << 13;
-                nValue |= (uint)(DIMskC.Checked ? 1 : 0) << 12;
-                nValue |= (uint)(DIMskB.Checked ? 1 : 0) << 11;
-                nValue |= (uint)(DIMskA.Checked ? 1 : 0) << 10;
-                nValue |= (uint)(DIMsk9.Checked ? 1 : 0) << 9;
-                nValue |= (uint)(DIMsk8.Checked ? 1 : 0) << 8;
-                nValue |= (uint)(DIMsk7.Checked ? 1 : 0) << 7;
-                nValue |= (uint)(DIMsk6.Checked ? 1 : 0) << 6;
-                nValue |= (uint)(DIMsk5.Checked ? 1 : 0) << 5;
-                nValue |= (uint)(DIMsk4.Checked ? 1 : 0) << 4;
-                nValue |= (uint)(DIMsk3.Checked ? 1 : 0) << 3;
-                nValue |= (uint)(DIMsk2.Checked ? 1 : 0) << 2;
-                nValue |= (uint)(DIMsk1.Checked ? 1 : 0) << 1;
-                nValue |= (uint)(DIMsk0.Checked ? 1 : 0);
-                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, nValue, out hEvent, false);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, COSMask(), out hEvent, false);
                 tmCOS.Enabled = true;
                 lbCOSLatchCount.Text = "0";
                 btnCheckCOS.Text = "Checking...";
@@ -2857,51 +2841,38 @@ namespace UD7230
 
         private void tmCOS_Tick(object sender, System.EventArgs e)
         {
-            uint COSData;
+            // DoCOSCallback is false while the timer is armed, so DisplayCOSData registers no callback.
             if (Module1.WaitForSingleObject(hEvent, 0) == 0)
-            {
-                Module1.UD_DI_GetCOSLatchData32(Module1.bg, 0, out COSData);
-                COSLatchDataF.Checked = ((COSData >> 15) & 1) != 0;
-                COSLatchDataE.Checked = ((COSData >> 14) & 1) != 0;
-                COSLatchDataD.Checked = ((COSData >> 13) & 1) != 0;
-                COSLatchDataC.Checked = ((COSData >> 12) & 1) != 0;
-                COSLatchDataB.Checked = ((COSData >> 11) & 1) != 0;
-                COSLatchDataA.Checked = ((COSData >> 10) & 1) != 0;
-                COSLatchData9.Checked = ((COSData >> 9) & 1) != 0;
-                COSLatchData8.Checked = ((COSData >> 8) & 1) != 0;
-                COSLatchData7.Checked = ((COSData >> 7) & 1) != 0;
-                COSLatchData6.Checked = ((COSData >> 6) & 1) != 0;
-                COSLatchData5.Checked = ((COSData >> 5) & 1) != 0;
-                COSLatchData4.Checked = ((COSData >> 4) & 1) != 0;
-                COSLatchData3.Checked = ((COSData >> 3) & 1) != 0;
-                COSLatchData2.Checked = ((COSData >> 2) & 1) != 0;
-                COSLatchData1.Checked = ((COSData >> 1) & 1) != 0;
-                COSLatchData0.Checked = ((COSData >> 0) & 1) != 0;
-                lbCOSLatchCount.Text = (UInt32.Parse(lbCOSLatchCount.Text, System.Globalization.NumberStyles.None) + 1).ToString();
-            }
+                DisplayCOSData();
+        }
+
+        // Bit n comes from DIMsk n.
+        private uint COSMask()
+        {
+            uint nValue = (uint)(DIMskF.Checked ? 1 : 0) << 15;
+            nValue |= (uint)(DIMskE.Checked ? 1 : 0) << 14;
+            nValue |= (uint)(DIMskD.Checked ? 1 : 0) << 13;
+            nValue |= (uint)(DIMskC.Checked ? 1 : 0) << 12;
+            nValue |= (uint)(DIMskB.Checked ? 1 : 0) << 11;
+            nValue |= (uint)(DIMskA.Checked ? 1 : 0) << 10;
+            nValue |= (uint)(DIMsk9.Checked ? 1 : 0) << 9;
+            nValue |= (uint)(DIMsk8.Checked ? 1 : 0) << 8;
+            nValue |= (uint)(DIMsk7.Checked ? 1 : 0) << 7;
+            nValue |= (uint)(DIMsk6.Checked ? 1 : 0) << 6;
+            nValue |= (uint)(DIMsk5.Checked ? 1 : 0) << 5;
+            nValue |= (uint)(DIMsk4.Checked ? 1 : 0) << 4;
+            nValue |= (uint)(DIMsk3.Checked ? 1 : 0) << 3;
+            nValue |= (uint)(DIMsk2.Checked ? 1 : 0) << 2;
+            nValue |= (uint)(DIMsk1.Checked ? 1 : 0) << 1;
+            nValue |= (uint)(DIMsk0.Checked ? 1 : 0);
+            return nValue;
         }
 
         private void btnCOSCallback_Click(object sender, System.EventArgs e)
         {
             if (!DoCOSCallback)
             {
-                uint nValue = (uint)(DIMskF.Checked ? 1 : 0) << 15;
-                nValue |= (uint)(DIMskE.Checked ? 1 : 0) << 14;
-                nValue |= (uint)(DIMskD.Checked ? 1 : 0) << 13;
-                nValue |= (uint)(DIMskC.Checked ? 1 : 0) << 12;
-                nValue |= (uint)(DIMskB.Checked ? 1 : 0) << 11;
-                nValue |= (uint)(DIMskA.Checked ? 1 : 0) << 10;
-                nValue |= (uint)(DIMsk9.Checked ? 1 : 0) << 9;
-                nValue |= (uint)(DIMsk8.Checked ? 1 : 0) << 8;
-                nValue |= (uint)(DIMsk7.Checked ? 1 : 0) << 7;
-                nValue |= (uint)(DIMsk6.Checked ? 1 : 0) << 6;
-                nValue |= (uint)(DIMsk5.Checked ? 1 : 0) << 5;
-                nValue |= (uint)(DIMsk4.Checked ? 1 : 0) << 4;
-                nValue |= (uint)(DIMsk3.Checked ? 1 : 0) << 3;
-                nValue |= (uint)(DIMsk2.Checked ? 1 : 0) << 2;
-                nValue |= (uint)(DIMsk1.Checked ? 1 : 0) << 1;
-                nValue |= (uint)(DIMsk0.Checked ? 1 : 0);
-                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, nValue, out hEvent, false);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, COSMask(), out hEvent, false);
                 Module1.UD_DIO_INT_EventMessage(Module1.bg, 1, hEvent, IntPtr.Zero, 0, COSEvent);
                 lbCOSLatchCount.Text = "0";
                 btnCOSCallback.Text = "Checking...";
