@@ -257,14 +257,15 @@ public class USBDASK
         return WriteDO(CardNumber, Port, old => State != 0 ? old | 1u << Line : old & ~(1u << Line));
     }
 
-    static short ReadPort(ushort CardNumber, ushort Port, out uint Value)
+    // Reads port Port of one of the card's per-port registers (DI reads the DO latch it is wired to).
+    static short ReadPort(ushort CardNumber, ushort Port, Func<SimCard, uint[]> registers, out uint Value)
     {
         uint value = 0;
         short result = OnCard(CardNumber, card =>
         {
             if (Port >= Ports)
                 return ErrorInvalidParameter;
-            value = card.DOLatch[Port];
+            value = registers(card)[Port];
             return NoError;
         });
         Value = value;
@@ -274,16 +275,16 @@ public class USBDASK
     static short ReadLine(ushort CardNumber, ushort Port, ushort Line, out ushort State)
     {
         uint value = 0;
-        short result = Line < 32 ? ReadPort(CardNumber, Port, out value) : ErrorInvalidParameter;
+        short result = Line < 32 ? ReadPort(CardNumber, Port, card => card.DOLatch, out value) : ErrorInvalidParameter;
         State = result == NoError ? (ushort)(value >> Line & 1) : (ushort)0;
         return result;
     }
 
-    public static short UD_DO_ReadPort(ushort CardNumber, ushort Port, out uint Value) => ReadPort(CardNumber, Port, out Value);
+    public static short UD_DO_ReadPort(ushort CardNumber, ushort Port, out uint Value) => ReadPort(CardNumber, Port, card => card.DOLatch, out Value);
 
     public static short UD_DO_ReadLine(ushort CardNumber, ushort Port, ushort Line, out ushort State) => ReadLine(CardNumber, Port, Line, out State);
 
-    public static short UD_DI_ReadPort(ushort CardNumber, ushort Port, out uint Value) => ReadPort(CardNumber, Port, out Value);
+    public static short UD_DI_ReadPort(ushort CardNumber, ushort Port, out uint Value) => ReadPort(CardNumber, Port, card => card.DOLatch, out Value);
 
     public static short UD_DI_ReadLine(ushort CardNumber, ushort Port, ushort Line, out ushort State) => ReadLine(CardNumber, Port, Line, out State);
 
@@ -298,19 +299,7 @@ public class USBDASK
         });
     }
 
-    public static short UD_DO_GetInitPattern(ushort CardNumber, ushort Port, out uint Pattern)
-    {
-        uint pattern = 0;
-        short result = OnCard(CardNumber, card =>
-        {
-            if (Port >= Ports)
-                return ErrorInvalidParameter;
-            pattern = card.DOInitPattern[Port];
-            return NoError;
-        });
-        Pattern = pattern;
-        return result;
-    }
+    public static short UD_DO_GetInitPattern(ushort CardNumber, ushort Port, out uint Pattern) => ReadPort(CardNumber, Port, card => card.DOInitPattern, out Pattern);
 
     public static short UD_DI_Control(ushort CardNumber, ushort Port, uint FilterEnable)
     {
@@ -350,19 +339,7 @@ public class USBDASK
         return result;
     }
 
-    public static short UD_DI_GetCOSLatchData32(ushort CardNumber, ushort Port, out uint Latch)
-    {
-        uint latch = 0;
-        short result = OnCard(CardNumber, card =>
-        {
-            if (Port >= Ports)
-                return ErrorInvalidParameter;
-            latch = card.COSLatch[Port];
-            return NoError;
-        });
-        Latch = latch;
-        return result;
-    }
+    public static short UD_DI_GetCOSLatchData32(ushort CardNumber, ushort Port, out uint Latch) => ReadPort(CardNumber, Port, card => card.COSLatch, out Latch);
 
     /// <summary>Mode 1 registers the callback for the next change of state, mode 0 unregisters it.</summary>
     public static short UD_DIO_INT_EventMessage(ushort CardNumber, short Mode, IntPtr hEvent, IntPtr windowHandle, uint message, Delegate callback)
@@ -476,16 +453,13 @@ public class USBDASK
 
     public static short UD_GPTC_Clear(ushort CardNumber, ushort GptcNo)
     {
-        lock (sync)
+        return OnCard(CardNumber, card =>
         {
-            SimCard card = CardNumber < MaxHandles ? handles[CardNumber] : null;
-            if (card == null)
-                return ErrorInvalidCardHandle;
             if (GptcNo >= card.GPTC.Length)
                 return ErrorInvalidParameter;
             card.GPTC[GptcNo] = new Gptc();
             return NoError;
-        }
+        });
     }
 
     // Seconds that the counter has run, and whether a whole period of the input has passed.
