@@ -275,6 +275,7 @@ Public Class Form1
         m_GPTCMode = 2
 
         Update_UI(2) '2: Pulse Gennerate Mode
+        ComboBox3_SelectedIndexChanged(ComboBox3, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -290,6 +291,7 @@ Public Class Form1
         m_dwPulseCount = 1
 
         Update_UI(3) '3 : Pulse Train Generation Mode
+        ComboBox4_SelectedIndexChanged(ComboBox4, EventArgs.Empty)
     End Sub
 
     '//////////////////////////////////////////////////////////////////////////////////

@@ -154,7 +154,7 @@ public sealed class FormTests : IDisposable
     [Theory]
     [InlineData(3, 1, 5, 40000000u, 0u, "TextBox3", "Wait trigger to generate a 1.000000 sec. period pulse...")]
     [InlineData(4, 0, 8, 40000000u, 0u, "TextBox6", "Out rate: 1.000000 Hz, pulse train will be generated while GATED pin is high...")]
-    [InlineData(4, 2, 11, 20000000u, 60000000u, "TextBox6", "Out rate: 1.000000 Hz, duty cycle: 0.75%, pulse train will be generated ...")]
+    [InlineData(4, 2, 11, 20000000u, 60000000u, "TextBox6", "Out rate: 1.000000 Hz, duty cycle: 75.00%, pulse train will be generated ...")]
     public void GenerationStartsInTheChosenModeAndStopClears(int panel, int index, int mode, uint reg1, uint reg2, string box, string text)
     {
         Open();
@@ -171,5 +171,20 @@ public sealed class FormTests : IDisposable
         button.PerformClick();
         Assert.False(USBDASK.Card(0).GPTC[0].Running);
         Assert.Equal("Start", button.Text);
+    }
+
+    // Chosen again after the event count panel, a generation panel sets up the item its list shows.
+    [Theory]
+    [InlineData(3, 4, 40000000u)]
+    [InlineData(4, 8, 40000000u)]
+    public void GenerationChosenAgainStartsInTheModeItsListShows(int panel, int mode, uint reg1)
+    {
+        Open();
+        Ctl<RadioButton>("RadioButton" + panel).Checked = true;
+        Ctl<RadioButton>("RadioButton1").Checked = true;
+        Ctl<RadioButton>("RadioButton" + panel).Checked = true;
+        Ctl<Button>("Button" + panel).PerformClick();
+        var gptc = USBDASK.Card(0).GPTC[0];
+        Assert.Equal(new uint[] { (uint)mode, 2, reg1 }, new uint[] { gptc.Mode, gptc.Source, gptc.Register1 });
     }
 }

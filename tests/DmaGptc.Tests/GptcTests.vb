@@ -81,4 +81,16 @@ Public Class GptcTests
         Assert.False(Counter().Running)
         Assert.Equal(startBit, Counter().Controls.ContainsKey(0) AndAlso Counter().Controls(0) = 0)
     End Sub
+
+    ''' <summary>Chosen again after the gated count, a generation block sets up the item its list shows.</summary>
+    <Theory>
+    <InlineData(3, 4UI, 0UI)>
+    <InlineData(4, 8UI, 10UI)>
+    Sub GenerationChosenAgainStartsInTheModeItsListShows(block As Integer, mode As UInteger, reg2 As UInteger)
+        Ctl(Of RadioButton)("RadioButton" & block).Checked = True
+        Ctl(Of RadioButton)("RadioButton1").Checked = True
+        Ctl(Of RadioButton)("RadioButton" & block).Checked = True
+        Ctl(Of Button)("Button" & block).PerformClick()
+        Assert.Equal({mode, 2UI, 40000000UI, reg2}, {Counter().Mode, Counter().Source, Counter().Register1, Counter().Register2})
+    End Sub
 End Class

@@ -135,4 +135,18 @@ Public Class FormTests
         Assert.False(USBDASK.Card(0).GPTC(0).Running)
         Assert.Equal("Start", button.Text)
     End Sub
+
+    ' Chosen again after the event count panel, a generation panel sets up the item its list shows.
+    <Theory>
+    <InlineData(3, 4, 40000000UI)>
+    <InlineData(4, 8, 40000000UI)>
+    Public Sub GenerationChosenAgainStartsInTheModeItsListShows(panel As Integer, mode As Integer, reg1 As UInteger)
+        Open()
+        Ctl(Of RadioButton)("RadioButton" & panel).Checked = True
+        Ctl(Of RadioButton)("RadioButton1").Checked = True
+        Ctl(Of RadioButton)("RadioButton" & panel).Checked = True
+        Ctl(Of Button)("Button" & panel).PerformClick()
+        Dim gptc = USBDASK.Card(0).GPTC(0)
+        Assert.Equal({CUInt(mode), 2UI, reg1}, {CUInt(gptc.Mode), CUInt(gptc.Source), gptc.Register1})
+    End Sub
 End Class

@@ -211,9 +211,9 @@ namespace _902gptc
 					m_wSrcCtrl = 2;
 					m_dwLReg1_Val = 20000000;
 					m_dwLReg2_Va1 = 60000000;
-					// This is the high part's share of the period as a fraction: 60000000 /
-					// (20000000 + 60000000) = 0.75.
-					dDutyCycle =((double)m_dwLReg2_Va1) / (m_dwLReg1_Val + m_dwLReg2_Va1);
+					// This is the high part's share of the period in percent: 60000000 /
+					// (20000000 + 60000000) * 100 = 75%.
+					dDutyCycle =((double)m_dwLReg2_Va1) / (m_dwLReg1_Val + m_dwLReg2_Va1) * 100;
 					// 80000000 / (20000000 + 60000000) = 1 Hz, again divided as uint.
 					dOutFreq = TIMEBASE/(m_dwLReg1_Val + m_dwLReg2_Va1);	// Freq. = clock rate /(period + hi_period)
 					TextBox6.Text = String.Format("Out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train will be generated ...", dOutFreq, dDutyCycle);
@@ -225,7 +225,7 @@ namespace _902gptc
 					m_wSrcCtrl = 2;
 					m_dwLReg1_Val = 20000000;
 					m_dwLReg2_Va1 = 60000000;
-					dDutyCycle =((double)m_dwLReg2_Va1) / (m_dwLReg1_Val + m_dwLReg2_Va1);
+					dDutyCycle =((double)m_dwLReg2_Va1) / (m_dwLReg1_Val + m_dwLReg2_Va1) * 100;
 					dOutFreq = TIMEBASE/(m_dwLReg1_Val + m_dwLReg2_Va1);	// Freq. = clock rate /(period + hi_period)
 					TextBox6.Text = String.Format("Wait trigger to generate, out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train...", dOutFreq, dDutyCycle);
 					TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin if trigger is comming from GPTC/GATED pin.";
@@ -295,6 +295,7 @@ namespace _902gptc
 			ComboBox3.SelectedIndex = 0;
 
 			Update_UI(2);
+			ComboBox3_SelectedIndexChanged(ComboBox3, EventArgs.Empty);
 		}
 
 		private void RadioButton4_CheckedChanged(object sender, System.EventArgs e)
@@ -311,6 +312,7 @@ namespace _902gptc
 			m_dwPulseCount = 1;
     
 			Update_UI(3);
+			ComboBox4_SelectedIndexChanged(ComboBox4, EventArgs.Empty);
 		}
     
 		/// <summary>

@@ -253,6 +253,7 @@ Public Class Form1
         'GPTC_MDSEL_GATE_ACTIVE_LOW
         ComboBox3.SelectedIndex = 0
         Update_UI(2)
+        ComboBox3_SelectedIndexChanged(ComboBox3, EventArgs.Empty)
 
     End Sub
 
@@ -266,6 +267,7 @@ Public Class Form1
 
         ComboBox4.SelectedIndex = 0
         Update_UI(3)
+        ComboBox4_SelectedIndexChanged(ComboBox4, EventArgs.Empty)
 
     End Sub
 
