@@ -16,7 +16,7 @@ Public Class Form1
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
-        Dim wDev As UShort
+        Dim wDev As Integer
 
         'Get the card ID of the selected USB Module by using DLLFunctionG.
         Dim ret As Short

@@ -20,7 +20,7 @@ Public Class Form1
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim dwIndex As UShort
+        Dim dwIndex As Integer
         Dim ret As Short
         Dim bFound As Boolean
 

@@ -55,7 +55,7 @@ Public Class DialogCard
         End If
 
         'Update list box and select default board
-        Dim i As UInt16
+        Dim i As Integer
         For i = 0 To wModuleNum - 1
             ' Module type codes map to buttons as 1 for USB-1902, 2 for USB-1903 and 3 for
             ' USB-1901, so the code is not the model number.

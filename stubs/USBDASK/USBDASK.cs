@@ -403,7 +403,8 @@ public class USBDASK
         {
             if (Ctr > 1)
                 return ErrorInvalidParameter;
-            frequency = card.FrequencyEdges[Ctr] / Math.Max(Now() - card.FrequencyStart[Ctr], 1e-6);
+            // At the simulated counter's resolution of 1 mHz: rounded to three decimals.
+            frequency = Math.Round(card.FrequencyEdges[Ctr] / Math.Max(Now() - card.FrequencyStart[Ctr], 1e-6), 3);
             return NoError;
         });
         Frequency = frequency;

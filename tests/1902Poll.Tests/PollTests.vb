@@ -43,6 +43,15 @@ Public Class PollTests
         End Try
     End Sub
 
+    <Fact>
+    Sub DialogWithNoModuleOffersNoTypeAndNoOk()
+        Environment.SetEnvironmentVariable("USBDASK_MODULES", ",")
+        Using dlg As New _1902Poll.DialogCard()
+            dlg.Show()
+            Assert.False({"OK_Button", "radioButton_1902", "radioButton_1903", "radioButton_1901"}.Any(Function(name) Ctl(Of Control)(dlg, name).Enabled))
+        End Using
+    End Sub
+
     <Theory>
     <InlineData("1902Poll.exe")>
     <InlineData("1902dma.exe")>

@@ -15,12 +15,15 @@ Public Class ProgramTests
         Assert.Equal({moduleType, 3US, dioConfig}, {card.ModuleType, card.CardID, card.DIOConfigA})
     End Sub
 
+    ' "," is no module at all: the scan's loops run to -1.
     <Theory>
-    <InlineData("gptc.exe", "gptc")>
-    <InlineData("2401dma.exe", "2401dma")>
-    <InlineData("1210dma.exe", "1210dma")>
-    Sub WithoutItsModuleSaysSoAndEnds(exe As String, title As String)
-        AssertEndsAfterMessage(exe, "1:0,6:0", title)
+    <InlineData("gptc.exe", "gptc", "1:0,6:0")>
+    <InlineData("2401dma.exe", "2401dma", "1:0,6:0")>
+    <InlineData("1210dma.exe", "1210dma", "1:0,6:0")>
+    <InlineData("2401dma.exe", "2401dma", ",")>
+    <InlineData("1210dma.exe", "1210dma", ",")>
+    Sub WithoutItsModuleSaysSoAndEnds(exe As String, title As String, modules As String)
+        AssertEndsAfterMessage(exe, modules, title)
     End Sub
 
     <Theory>

@@ -211,7 +211,8 @@ public class MainDlgTests : IDisposable
         }
         Click("btnCtrData" + n);
         Assert.Equal("3", Get<TextBox>("tbRisnum" + n).Text);
-        Assert.InRange(double.Parse(Get<TextBox>("tbFreq" + n).Text), 3 / sinceReset.Elapsed.TotalSeconds, double.MaxValue);
+        Assert.Matches(@"^\d+(\.\d{1,3})?$", Get<TextBox>("tbFreq" + n).Text);
+        Assert.InRange(double.Parse(Get<TextBox>("tbFreq" + n).Text), 3 / sinceReset.Elapsed.TotalSeconds - 0.0005, double.MaxValue);
     }
 
     [Fact]
