@@ -8,5 +8,13 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global._7230VB.CardIDDlg
         End Sub
+
+        ' Mono draws no text in an AutoSize label with a Fixed3D border, such as the COS count, in
+        ' the default text rendering.
+        Protected Shared Shadows ReadOnly Property UseCompatibleTextRendering() As Boolean
+            Get
+                Return True
+            End Get
+        End Property
     End Class
 End Namespace
