@@ -55,7 +55,10 @@ Module Ui
         Dim start As New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe)) With {.UseShellExecute = False}
         Using program = Process.Start(start)
             Try
-                Process.Start("xdotool", "search --sync --onlyvisible --pid " & program.Id & " --name ""^Card Type$"" key --window %1 " & key).WaitForExit(60000)
+                ' The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+                ' which the press may already have closed, and xdotool then dies with the key held down.
+                Process.Start("xdotool", "search --sync --onlyvisible --pid " & program.Id & " --name ""^Card Type$"" windowfocus --sync").WaitForExit(60000)
+                Process.Start("xdotool", "key " & key).WaitForExit()
                 Return program.WaitForExit(30000)
             Finally
                 If Not program.HasExited Then program.Kill()

@@ -13,9 +13,12 @@ Public Class ProgramTests
         Assert.NotEqual(0, Screen.PrimaryScreen.Bounds.Width)
         Using program = Process.Start(New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False})
             Try
-                Using xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --sync --onlyvisible --pid " & program.Id & " --name ""FENVEVIA U7250"" windowfocus --sync key " & key) With {.UseShellExecute = False})
+                ' The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+                ' which the press may already have closed, and xdotool then dies with the key held down.
+                Using xdotool = Process.Start(New ProcessStartInfo("xdotool", "search --sync --onlyvisible --pid " & program.Id & " --name ""FENVEVIA U7250"" windowfocus --sync") With {.UseShellExecute = False})
                     Assert.True(xdotool.WaitForExit(60000), "no window")
                 End Using
+                Process.Start(New ProcessStartInfo("xdotool", "key " & key) With {.UseShellExecute = False}).WaitForExit()
                 Assert.True(program.WaitForExit(60000), "the program did not end")
                 Return program.ExitCode
             Finally

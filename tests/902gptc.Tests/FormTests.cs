@@ -96,8 +96,10 @@ public sealed class FormTests : IDisposable
                 // Escape presses Cancel; pressed again if the key was lost while the dialog opened.
                 for (int attempt = 0; attempt < 3 && !program.HasExited; attempt++)
                 {
-                    using (var keys = Process.Start("xdotool", "search --sync --onlyvisible --pid " + program.Id + " --name \"^Card Type$\" windowfocus --sync key Escape"))
-                        if (!keys.WaitForExit(60000)) keys.Kill();
+                    // The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+                    // which the press may already have closed, and xdotool then dies with the key held down.
+                    using (var keys = Process.Start("xdotool", "search --sync --onlyvisible --pid " + program.Id + " --name \"^Card Type$\" windowfocus --sync"))
+                        if (keys.WaitForExit(60000)) Process.Start("xdotool", "key Escape").WaitForExit(); else keys.Kill();
                     program.WaitForExit(20000);
                 }
                 Assert.True(program.HasExited, "the program still runs after Cancel");

@@ -56,9 +56,12 @@ Public MustInherit Class FormTest
     Protected Shared Sub AssertEndsAfterMessage(exe As String, modules As String, title As String)
         Dim start As New ProcessStartInfo("mono", Path.Combine(AppDomain.CurrentDomain.BaseDirectory, exe)) With {.UseShellExecute = False}
         start.EnvironmentVariables("USBDASK_MODULES") = modules
-        Using program = Process.Start(start), key = Process.Start("xdotool", "search --sync --onlyvisible --name ""^" & title & "$"" windowfocus --sync key Return")
+        ' The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+        ' which the press may already have closed, and xdotool then dies with the key held down.
+        Using program = Process.Start(start), key = Process.Start("xdotool", "search --sync --onlyvisible --name ""^" & title & "$"" windowfocus --sync")
             Try
                 Assert.True(key.WaitForExit(60000) AndAlso key.ExitCode = 0, "no message box")
+                Process.Start("xdotool", "key Return").WaitForExit()
                 Assert.True(program.WaitForExit(30000), "the program did not end")
             Finally
                 If Not key.HasExited Then key.Kill()

@@ -69,13 +69,16 @@ public class StartTests
     }
 
     // Presses a key in the first window whose title matches.
+    // The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+    // which the press may already have closed, and xdotool then dies with the key held down.
     static void Press(string title, string key)
     {
-        using (Process xdotool = Process.Start("xdotool", "search --sync --onlyvisible --name \"" + title + "\" windowfocus --sync key " + key))
+        using (Process xdotool = Process.Start("xdotool", "search --sync --onlyvisible --name \"" + title + "\" windowfocus --sync"))
         {
             Assert.True(xdotool.WaitForExit(60000));
             Assert.Equal(0, xdotool.ExitCode);
         }
+        Process.Start("xdotool", "key " + key).WaitForExit();
     }
 }
 

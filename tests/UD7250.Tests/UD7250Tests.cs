@@ -124,11 +124,15 @@ public class UD7250Tests : IDisposable
     public void ExitEndsTheProgram()
     {
         using (Process program = Process.Start(new ProcessStartInfo("mono", Path.Combine(Dir, "UD7250.exe")) { UseShellExecute = false, WorkingDirectory = Dir }))
-        using (Process keys = Process.Start("xdotool", "search --sync --onlyvisible --name \"FENVEVIA U7250\" windowfocus --sync key Escape"))
+        // The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+        // which the press may already have closed, and xdotool then dies with the key held down.
+        using (Process keys = Process.Start("xdotool", "search --sync --onlyvisible --name \"FENVEVIA U7250\" windowfocus --sync"))
         {
-            bool exited = program.WaitForExit(60000);
-            if (!keys.WaitForExit(1000))
+            if (keys.WaitForExit(60000))
+                Process.Start("xdotool", "key Escape").WaitForExit();
+            else
                 keys.Kill();
+            bool exited = program.WaitForExit(60000);
             if (!exited)
                 program.Kill();
             Assert.True(exited, "the program did not end");

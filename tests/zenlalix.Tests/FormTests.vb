@@ -63,8 +63,10 @@ Public Class FormTests
             Try
                 ' Escape presses Cancel; pressed again if the key was lost while the dialog opened.
                 For attempt = 1 To 3
-                    Using keys = Process.Start("xdotool", "search --sync --onlyvisible --pid " & program.Id & " --name ""^Card Type$"" windowfocus --sync key Escape")
-                        If Not keys.WaitForExit(60000) Then keys.Kill()
+                    ' The key goes in an xdotool run of its own: chained after search, its release is sent to the window,
+                    ' which the press may already have closed, and xdotool then dies with the key held down.
+                    Using keys = Process.Start("xdotool", "search --sync --onlyvisible --pid " & program.Id & " --name ""^Card Type$"" windowfocus --sync")
+                        If keys.WaitForExit(60000) Then Process.Start("xdotool", "key Escape").WaitForExit() Else keys.Kill()
                     End Using
                     If program.WaitForExit(20000) Then Exit For
                 Next
