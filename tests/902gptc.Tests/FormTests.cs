@@ -175,11 +175,12 @@ public sealed class FormTests : IDisposable
         Assert.Equal("Start", button.Text);
     }
 
-    // Chosen again after the event count panel, a generation panel sets up the item its list shows.
+    // Chosen again after the event count panel, a panel sets up the item its list shows.
     [Theory]
+    [InlineData(2, 2, 0u)]
     [InlineData(3, 4, 40000000u)]
     [InlineData(4, 8, 40000000u)]
-    public void GenerationChosenAgainStartsInTheModeItsListShows(int panel, int mode, uint reg1)
+    public void PanelChosenAgainStartsInTheModeItsListShows(int panel, int mode, uint reg1)
     {
         Open();
         Ctl<RadioButton>("RadioButton" + panel).Checked = true;

@@ -138,11 +138,12 @@ Public Class FormTests
         Assert.Equal("Start", button.Text)
     End Sub
 
-    ' Chosen again after the event count panel, a generation panel sets up the item its list shows.
+    ' Chosen again after the event count panel, a panel sets up the item its list shows.
     <Theory>
+    <InlineData(2, 2, 0UI)>
     <InlineData(3, 4, 40000000UI)>
     <InlineData(4, 8, 40000000UI)>
-    Public Sub GenerationChosenAgainStartsInTheModeItsListShows(panel As Integer, mode As Integer, reg1 As UInteger)
+    Public Sub PanelChosenAgainStartsInTheModeItsListShows(panel As Integer, mode As Integer, reg1 As UInteger)
         Open()
         Ctl(Of RadioButton)("RadioButton" & panel).Checked = True
         Ctl(Of RadioButton)("RadioButton1").Checked = True

@@ -270,11 +270,12 @@ namespace _902gptc
 			m_wPolCtrl = 0;	// rising edge.
 
 			m_GPTCMode = 2;	// Pulse period measurement Mode
-			// Setting the index raises SelectedIndexChanged only if the index actually changes. If
-			// it was already 0, m_GPTCMode keeps the value set here.
+			// Setting the index raises SelectedIndexChanged only if the index actually changes, so
+			// the handler is also called below for the item the list already shows.
 			ComboBox2.SelectedIndex = 0;
 
 			Update_UI(1);
+			ComboBox2_SelectedIndexChanged(ComboBox2, EventArgs.Empty);
 		}
 
 		private void RadioButton3_CheckedChanged(object sender, System.EventArgs e)
@@ -454,8 +455,6 @@ namespace _902gptc
 			}
 			else
 			{
-				timer1.Enabled = true;	// start the timer
-
 				// Mode 1 parameters are loaded here instead of being taken from the fields,
 				// because all four blocks share m_GPTCMode and the register values.
 				m_dwLReg1_Val = 0x7fffffff;
@@ -490,6 +489,7 @@ namespace _902gptc
 					return ;
 				}
 
+				timer1.Enabled = true;	// start the timer
 				m_bRunning0 = 1;
 				Button1.Text = "Stop";
 			}
@@ -511,9 +511,6 @@ namespace _902gptc
 			}
 			else
 			{
-				// The timer is started before Setup, so polling begins as soon as the counter is
-				// armed.
-				timer2.Enabled = true;	// start the timer
 				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount);
 				if( dwStatus < 0 )
 				{
@@ -534,6 +531,8 @@ namespace _902gptc
 					System.Windows.Forms.MessageBox.Show(String.Format("GPTC_Control Error: {0}", dwStatus));
 					return;
 				}
+				// The timer is started once the counter is armed, so a failed step leaves it off.
+				timer2.Enabled = true;	// start the timer
 				m_bRunning1 = 1;
 				Button2.Text = "Stop";
 			}
@@ -640,6 +639,7 @@ namespace _902gptc
 		{
 			if( disposing )
 			{
+				USBDASK.UD_Release_Card(m_hCard);
 				if(components != null)
 				{
 					components.Dispose();

@@ -237,6 +237,7 @@ Public Class Form1
         'GPTC_MDSEL_GATE_ACTIVE_LOW
         ComboBox2.SelectedIndex = 0
         Update_UI(1)
+        ComboBox2_SelectedIndexChanged(ComboBox2, EventArgs.Empty)
 
     End Sub
 
@@ -285,7 +286,6 @@ Public Class Form1
             m_bRunning0 = 0
             Timer1.Enabled = False
         Else
-            Timer1.Enabled = True
             ' Event counting always reloads these values here, whatever an earlier handler set.
             ' &H7FFFFFFF matches the initial count shown in TextBox1 at load.
             m_dwLReg1_Val = &H7FFFFFFF
@@ -320,6 +320,7 @@ Public Class Form1
                 Return
             End If
 
+            Timer1.Enabled = True
             m_bRunning0 = 1
             Button1.Text = "Stop"
         End If
@@ -335,7 +336,6 @@ Public Class Form1
             Timer2.Enabled = False
             Button2.Text = "Start"
         Else
-            Timer2.Enabled = True
             ' This uses whatever mode and register values the measurement selector left in the
             ' fields.
             ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
@@ -355,6 +355,7 @@ Public Class Form1
                 MessageBox.Show(String.Format("GPTC_Control Error: {0}", ret))
                 Return
             End If
+            Timer2.Enabled = True
             m_bRunning1 = 1
             Button2.Text = "Stop"
         End If
@@ -409,6 +410,10 @@ Public Class Form1
             m_bRunning3 = 1
             Button4.Text = "Stop"
         End If
+    End Sub
+
+    Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        USBDASK.UD_Release_Card(m_hCard)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
