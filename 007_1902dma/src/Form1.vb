@@ -167,6 +167,7 @@ Public Class Form1
                 End If
             End If
         Else
+            Me.Timer1.Enabled = False
             MsgBox("UD_AI_AsyncCheck failed. Error Code =" & Str(Err))
         End If
     End Sub

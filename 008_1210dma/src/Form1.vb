@@ -193,6 +193,7 @@ Public Class Form1
                 End If
             End If
         Else
+            Timer1.Enabled = False
             MsgBox("UD_AI_AsyncCheck failed. Error Code =" & Str(ret))
         End If
 

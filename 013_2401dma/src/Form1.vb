@@ -206,6 +206,7 @@ Public Class Form1
                 End If
             End If
         Else
+            Timer1.Enabled = False
             MsgBox("UD_AI_AsyncCheck failed. Error Code =" + Str(ret))
         End If
     End Sub

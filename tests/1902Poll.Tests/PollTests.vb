@@ -152,4 +152,18 @@ Public Class PollTests
         form.Close()
         Assert.Null(USBDASK.Card(h))
     End Sub
+
+    <Fact>
+    Sub DmaFailedStatusCheckIsToldOnceAndStopsThePolling()
+        Dim form = Open(Function() New _1902dma.Form1())
+        Try
+            Ctl(Of Button)(form, "btnStart").PerformClick()
+            USBDASK.UD_Release_Card(CUShort(Member(form, "Module_Num")))
+
+            Assert.Equal(1, BoxesWithinASecond(form))
+            Assert.False(CType(Member(form, "Timer1"), Timer).Enabled)
+        Finally
+            form.Close()
+        End Try
+    End Sub
 End Class

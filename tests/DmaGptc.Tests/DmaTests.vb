@@ -62,4 +62,17 @@ Public Class DmaTests
         Assert.Equal(Expected(8, 2000000).Select(Function(code) CShort(code - If(code > 32767, 65536, 0))), samples)
         AssertTracesStartAtTheirPositivePeaks(plot)
     End Sub
+
+    ''' <summary>A status check that fails, as when the module is pulled out, is told once and ends the polling.</summary>
+    <Theory>
+    <InlineData(GetType(Global._2401dma.Form1))>
+    <InlineData(GetType(Global._1210dma.Form1))>
+    Sub FailedStatusCheckIsToldOnceAndStopsThePolling(type As Type)
+        Show(type)
+        Ctl(Of Button)("btnStart").PerformClick()
+        USBDASK.UD_Release_Card(CUShort(Member("Module_Num")))
+
+        Assert.Equal(1, BoxesWithinASecond(Form))
+        Assert.False(Member("Timer1").Enabled)
+    End Sub
 End Class
