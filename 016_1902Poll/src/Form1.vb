@@ -67,6 +67,7 @@ Public Class Form1
 
         If (ret <> 0) Then
             MsgBox("UD_DIO_Config error  =" + Str(ret))
+            USBDASK.UD_Release_Card(Module_Num)
             End
         End If
 
@@ -76,6 +77,7 @@ Public Class Form1
 
         If (ret <> 0) Then
             MsgBox("UD_AI_Channel_Config error  =" + Str(ret))
+            USBDASK.UD_Release_Card(Module_Num)
             End
         End If
 
@@ -190,7 +192,12 @@ Public Class Form1
         Dim DiUpdate1 As UInt32
 
         ret = USBDASK.UD_DI_ReadPort(Module_Num, 0, InData0)
-        ret = USBDASK.UD_DI_ReadPort(Module_Num, 1, InData1)
+        If (ret = 0) Then ret = USBDASK.UD_DI_ReadPort(Module_Num, 1, InData1)
+        If (ret <> 0) Then
+            Me.Timer1.Enabled = False
+            MsgBox("UD_DI_ReadPort failed. Error Code =" + Str(ret))
+            Return
+        End If
 
         ' XOR leaves a 1 only for bits that changed since the last read.
         DiUpdate0 = InData0 Xor m_InData0
