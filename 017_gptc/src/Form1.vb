@@ -260,6 +260,7 @@ Public Class Form1
         m_GPTCMode = 2
 
         Update_UI(1) '1: Pulse Measurement Mode
+        ComboBox2_SelectedIndexChanged(ComboBox2, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -307,8 +308,6 @@ Public Class Form1
             m_bRunning0 = 0     '0: Stop now
             Timer1.Enabled = False
         Else    'Stopped    If (m_bRunning0 = 0)
-            'Set Timer
-            Me.Timer1.Enabled = True
             '********************************************************************************************************
             'Simple Gated Event Count Mode
             m_dwLReg1_Val = &H7FFFFFFF
@@ -337,6 +336,8 @@ Public Class Form1
                 Return
             End If
 
+            'Set Timer
+            Me.Timer1.Enabled = True
             'Set Flag
             m_bRunning0 = 1
             Button1.Text = "Stop"
@@ -355,7 +356,6 @@ Public Class Form1
             Timer2.Enabled = False
         Else    'Stopped    If (m_bRunning1 = 0)
 
-            Timer2.Enabled = True
             wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
             If wRetCode < 0 Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", wRetCode))
@@ -374,6 +374,7 @@ Public Class Form1
                 Return
             End If
 
+            Timer2.Enabled = True
             'Set Flag
             m_bRunning1 = 1
             Button2.Text = "Stop"
@@ -577,7 +578,7 @@ Public Class Form1
 
 
         ' Configure DIO_2401
-        wRetCode = wRetCode = USBDASK.UD_DIO_2401_Config(m_hCard, 1)  '0: input mode, 1: output mode
+        wRetCode = USBDASK.UD_DIO_2401_Config(m_hCard, 1)  '0: input mode, 1: output mode
         ' All four blocks use this one channel number.
         m_wGPTCNo = 0 'Set NO 1 to be default
         TextBox1.Text = "&H7fffffff"

@@ -82,15 +82,16 @@ Public Class GptcTests
         Assert.Equal(startBit, Counter().Controls.ContainsKey(0) AndAlso Counter().Controls(0) = 0)
     End Sub
 
-    ''' <summary>Chosen again after the gated count, a generation block sets up the item its list shows.</summary>
+    ''' <summary>Chosen again after the gated count, a block sets up the item its list shows.</summary>
     <Theory>
-    <InlineData(3, 4UI, 0UI)>
-    <InlineData(4, 8UI, 10UI)>
-    Sub GenerationChosenAgainStartsInTheModeItsListShows(block As Integer, mode As UInteger, reg2 As UInteger)
+    <InlineData(2, 2UI, 0UI, 0UI)>
+    <InlineData(3, 4UI, 40000000UI, 0UI)>
+    <InlineData(4, 8UI, 40000000UI, 10UI)>
+    Sub BlockChosenAgainStartsInTheModeItsListShows(block As Integer, mode As UInteger, reg1 As UInteger, reg2 As UInteger)
         Ctl(Of RadioButton)("RadioButton" & block).Checked = True
         Ctl(Of RadioButton)("RadioButton1").Checked = True
         Ctl(Of RadioButton)("RadioButton" & block).Checked = True
         Ctl(Of Button)("Button" & block).PerformClick()
-        Assert.Equal({mode, 2UI, 40000000UI, reg2}, {Counter().Mode, Counter().Source, Counter().Register1, Counter().Register2})
+        Assert.Equal({mode, 2UI, reg1, reg2}, {Counter().Mode, Counter().Source, Counter().Register1, Counter().Register2})
     End Sub
 End Class
