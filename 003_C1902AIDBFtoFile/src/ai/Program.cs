@@ -146,6 +146,7 @@ namespace ai
          if (saRetVal < 0) // Have some error
          {
             Console.WriteLine("UD_AI_1902_Config Error: {0}\r\n", saRetVal);
+            USBDASK.UD_Release_Card(wCardNumber);
             Environment.Exit(1);
          }
 
@@ -159,6 +160,7 @@ namespace ai
          if (saRetVal < 0)  // Have some error
          {
             Console.WriteLine("UD_AI_AsyncDblBufferMode Error: {0}\r\n", saRetVal);
+            USBDASK.UD_Release_Card(wCardNumber);
             Environment.Exit(1);
          }
 
@@ -172,6 +174,7 @@ namespace ai
          if (saRetVal < 0) // Have some error
          {
             Console.WriteLine("UD_AI_1902_CounterInterval Error: {0}\r\n", saRetVal);
+            USBDASK.UD_Release_Card(wCardNumber);
             Environment.Exit(1);
          }
 
@@ -213,9 +216,7 @@ namespace ai
                   Console.WriteLine("\r\nBuffer0 Half Ready...\r\n");
                   Console.WriteLine("Write {0} samples of Buffer0 to {1}.dat file...\r\n", scans_per_request, szFileName);
                   Console.WriteLine("                            Press any key to stop...\r\n");
-                  // The return value is not checked. A failed write is not reported and polling
-                  // carries on.
-                  USBDASK.UD_AI_AsyncDblBufferToFile(wCardNumber);
+                  saRetVal = USBDASK.UD_AI_AsyncDblBufferToFile(wCardNumber);
                   HalfReady_Flag = 1;
                }
                else
@@ -223,8 +224,15 @@ namespace ai
                   Console.WriteLine("\r\nBuffer1 Half Ready...\r\n");
                   Console.WriteLine("Write {0} samples of Buffer1 to {1}.dat file...\r\n", scans_per_request, szFileName);
                   Console.WriteLine("                            Press any key to stop...\r\n");
-                  USBDASK.UD_AI_AsyncDblBufferToFile(wCardNumber);
+                  saRetVal = USBDASK.UD_AI_AsyncDblBufferToFile(wCardNumber);
                   HalfReady_Flag = 0;
+               }
+               if (saRetVal < 0)
+               {
+                  Console.WriteLine("AI_AsyncDblBufferToFile Error: {0}\r\n", saRetVal);
+                  USBDASK.UD_AI_AsyncClear(wCardNumber, out userStatus);
+                  USBDASK.UD_Release_Card(wCardNumber);
+                  Environment.Exit(1);
                }
             }
 

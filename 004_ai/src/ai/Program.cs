@@ -131,6 +131,7 @@ namespace ai
             if (ret < 0)
             {
                 Console.WriteLine("UD_AI_1902_Config Error: {0}\r\n", ret);
+                USBDASK.UD_Release_Card(wCardNumber);
                 Environment.Exit(1);
             }
 
@@ -139,6 +140,7 @@ namespace ai
             if (ret < 0)
             {
                 Console.WriteLine("UD_AI_AsyncDblBufferMode Error: {0}\r\n", ret);
+                USBDASK.UD_Release_Card(wCardNumber);
                 Environment.Exit(1);
             }
 
@@ -146,6 +148,7 @@ namespace ai
             if (ret < 0)
             {
                 Console.WriteLine("UD_AI_1902_CounterInterval Error: {0}\r\n", ret);
+                USBDASK.UD_Release_Card(wCardNumber);
                 Environment.Exit(1);
             }
 
@@ -162,7 +165,7 @@ namespace ai
             }
 
             // Polls until the driver reports the acquisition stopped or a key is pressed; the
-            // pressed key is not consumed, so the final ReadKey can return at once.
+            // pressed key is consumed after the loop, so the final ReadKey waits for another.
             do
             {
 
@@ -185,6 +188,7 @@ namespace ai
                 }
 
             } while (!Console.KeyAvailable);
+            if (Console.KeyAvailable) Console.ReadKey();
 
             //用一個函式來結束所有動作, 接在主程式任何一次的函式呼叫後皆可.
             ret = USBDASK.UD_AI_AsyncClear(wCardNumber, out wOffset);
