@@ -160,7 +160,7 @@ Public Class PollTests
             Ctl(Of Button)(form, "btnStart").PerformClick()
             USBDASK.UD_Release_Card(CUShort(Member(form, "Module_Num")))
 
-            Assert.Equal(1, BoxesWithinASecond(form))
+            Assert.Equal(1, BoxesWithinASecondOfTheFirst(form))
             Assert.False(CType(Member(form, "Timer1"), Timer).Enabled)
         Finally
             form.Close()

@@ -72,7 +72,7 @@ Public Class DmaTests
         Ctl(Of Button)("btnStart").PerformClick()
         USBDASK.UD_Release_Card(CUShort(Member("Module_Num")))
 
-        Assert.Equal(1, BoxesWithinASecond(Form))
+        Assert.Equal(1, BoxesWithinASecondOfTheFirst(Form))
         Assert.False(Member("Timer1").Enabled)
     End Sub
 End Class
