@@ -2508,27 +2508,27 @@ namespace UD7230
             nValue |= (uint)(DOW0.Checked ? 1 : 0);
 
             // Port 0 carries all sixteen outputs, so bits 8 to 15 are valid in this word.
-            Module1.UD_DO_WritePort(Module1.bg, 0, nValue);
+            Module1.UD_DO_WritePort(Module1.hCard, 0, nValue);
 		}
 
         private void btnWriteLine_Click(object sender, System.EventArgs e)
 		{
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 0, (ushort)(DOW0.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 1, (ushort)(DOW1.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 2, (ushort)(DOW2.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 3, (ushort)(DOW3.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 4, (ushort)(DOW4.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 5, (ushort)(DOW5.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 6, (ushort)(DOW6.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 7, (ushort)(DOW7.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 8, (ushort)(DOW8.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 9, (ushort)(DOW9.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 10, (ushort)(DOWA.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 11, (ushort)(DOWB.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 12, (ushort)(DOWC.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 13, (ushort)(DOWD.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 14, (ushort)(DOWE.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.bg, 0, 15, (ushort)(DOWF.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 0, (ushort)(DOW0.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 1, (ushort)(DOW1.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 2, (ushort)(DOW2.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 3, (ushort)(DOW3.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 4, (ushort)(DOW4.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 5, (ushort)(DOW5.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 6, (ushort)(DOW6.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 7, (ushort)(DOW7.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 8, (ushort)(DOW8.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 9, (ushort)(DOW9.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 10, (ushort)(DOWA.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 11, (ushort)(DOWB.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 12, (ushort)(DOWC.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 13, (ushort)(DOWD.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 14, (ushort)(DOWE.Checked ? 1 : 0));
+            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 15, (ushort)(DOWF.Checked ? 1 : 0));
 		}
 
 		private void btnCtr0_Click(object sender, System.EventArgs e)
@@ -2548,7 +2548,7 @@ namespace UD7230
 
             // Counter index 0; the reset bits are sent on every Set while their boxes stay
             // checked.
-            Module1.UD_CTR_Control(Module1.bg, 0, nValue);
+            Module1.UD_CTR_Control(Module1.hCard, 0, nValue);
         }
 
         private void btnCtr1_Click(object sender, System.EventArgs e)
@@ -2563,7 +2563,7 @@ namespace UD7230
             if (Ctr1Pol.Checked)
                 nValue |= 8;
 
-            Module1.UD_CTR_Control(Module1.bg, 1, nValue);
+            Module1.UD_CTR_Control(Module1.hCard, 1, nValue);
         }
 
         private void btnCtr0MinPW_Click(object sender, System.EventArgs e)
@@ -2575,7 +2575,7 @@ namespace UD7230
             // 1/(48MHz), so 48 means 1 µs and 65535 is about 1.365 ms.
             if (UInt16.TryParse(tbCtr0MinPW.Text, System.Globalization.NumberStyles.None, null, out nValue))
             {
-                Module1.UD_CTR_SetupMinPulseWidth(Module1.bg, 0, nValue);
+                Module1.UD_CTR_SetupMinPulseWidth(Module1.hCard, 0, nValue);
             }
             else
             {
@@ -2590,7 +2590,7 @@ namespace UD7230
             // 1.
             if (UInt16.TryParse(tbCtr1MinPW.Text, System.Globalization.NumberStyles.None, null, out nValue))
             {
-                Module1.UD_CTR_SetupMinPulseWidth(Module1.bg, 1, nValue);
+                Module1.UD_CTR_SetupMinPulseWidth(Module1.hCard, 1, nValue);
             }
             else
             {
@@ -2605,7 +2605,7 @@ namespace UD7230
             // a single line.
             if (UInt16.TryParse(tbDIMinPW.Text, System.Globalization.NumberStyles.None, null, out nValue))
             {
-                Module1.UD_DI_SetupMinPulseWidth(Module1.bg, nValue);
+                Module1.UD_DI_SetupMinPulseWidth(Module1.hCard, nValue);
             }
             else
             {
@@ -2633,13 +2633,13 @@ namespace UD7230
             nValue |= (uint)(DIFtrEn2.Checked ? 1 : 0) << 2;
             nValue |= (uint)(DIFtrEn1.Checked ? 1 : 0) << 1;
             nValue |= (uint)(DIFtrEn0.Checked ? 1 : 0);
-            Module1.UD_DI_Control(Module1.bg, 0, nValue);
+            Module1.UD_DI_Control(Module1.hCard, 0, nValue);
         }
 
         private void btnReadPort_Click(object sender, System.EventArgs e)
         {
             uint nValue;
-            Module1.UD_DO_ReadPort(Module1.bg, 0, out nValue);
+            Module1.UD_DO_ReadPort(Module1.hCard, 0, out nValue);
             DORF.Checked = ((nValue >> 15) & 1) != 0;
             DORE.Checked = ((nValue >> 14) & 1) != 0;
             DORD.Checked = ((nValue >> 13) & 1) != 0;
@@ -2661,22 +2661,22 @@ namespace UD7230
         private void btnReadLine_Click(object sender, System.EventArgs e)
         {
             ushort[] DOBit = new ushort[16];
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 0, out DOBit[0]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 1, out DOBit[1]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 2, out DOBit[2]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 3, out DOBit[3]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 4, out DOBit[4]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 5, out DOBit[5]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 6, out DOBit[6]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 7, out DOBit[7]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 8, out DOBit[8]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 9, out DOBit[9]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 10, out DOBit[10]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 11, out DOBit[11]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 12, out DOBit[12]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 13, out DOBit[13]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 14, out DOBit[14]);
-            Module1.UD_DO_ReadLine(Module1.bg, 0, 15, out DOBit[15]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 0, out DOBit[0]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 1, out DOBit[1]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 2, out DOBit[2]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 3, out DOBit[3]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 4, out DOBit[4]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 5, out DOBit[5]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 6, out DOBit[6]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 7, out DOBit[7]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 8, out DOBit[8]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 9, out DOBit[9]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 10, out DOBit[10]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 11, out DOBit[11]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 12, out DOBit[12]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 13, out DOBit[13]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 14, out DOBit[14]);
+            Module1.UD_DO_ReadLine(Module1.hCard, 0, 15, out DOBit[15]);
             DORF.Checked = DOBit[15] != 0;
             DORE.Checked = DOBit[14] != 0;
             DORD.Checked = DOBit[13] != 0;
@@ -2699,8 +2699,8 @@ namespace UD7230
         {
             uint RisingEdgeCount;
             double Freq;
-            Module1.UD_CTR_ReadRisingEdgeCounter(Module1.bg, 0, out RisingEdgeCount);
-            Module1.UD_CTR_ReadFrequency(Module1.bg, 0, out Freq);
+            Module1.UD_CTR_ReadRisingEdgeCounter(Module1.hCard, 0, out RisingEdgeCount);
+            Module1.UD_CTR_ReadFrequency(Module1.hCard, 0, out Freq);
             tbRisnum0.Text = RisingEdgeCount.ToString();
             tbFreq0.Text = Freq.ToString();
         }
@@ -2709,8 +2709,8 @@ namespace UD7230
         {
             uint RisingEdgeCount;
             double Freq;
-            Module1.UD_CTR_ReadRisingEdgeCounter(Module1.bg, 1, out RisingEdgeCount);
-            Module1.UD_CTR_ReadFrequency(Module1.bg, 1, out Freq);
+            Module1.UD_CTR_ReadRisingEdgeCounter(Module1.hCard, 1, out RisingEdgeCount);
+            Module1.UD_CTR_ReadFrequency(Module1.hCard, 1, out Freq);
             tbRisnum1.Text = RisingEdgeCount.ToString();
             tbFreq1.Text = Freq.ToString();
         }
@@ -2733,13 +2733,13 @@ namespace UD7230
             nValue |= (uint)(DOSetInitPtn2.Checked ? 1 : 0) << 2;
             nValue |= (uint)(DOSetInitPtn1.Checked ? 1 : 0) << 1;
             nValue |= (uint)(DOSetInitPtn0.Checked ? 1 : 0);
-            Module1.UD_DO_SetInitPattern(Module1.bg, 0, nValue);
+            Module1.UD_DO_SetInitPattern(Module1.hCard, 0, nValue);
         }
 
         private void btnDOGetInitPtn_Click(object sender, System.EventArgs e)
         {
             uint nValue;
-            Module1.UD_DO_GetInitPattern(Module1.bg, 0, out nValue);
+            Module1.UD_DO_GetInitPattern(Module1.hCard, 0, out nValue);
             DOGetInitPtnF.Checked = ((nValue >> 15) & 1) != 0;
             DOGetInitPtnE.Checked = ((nValue >> 14) & 1) != 0;
             DOGetInitPtnD.Checked = ((nValue >> 13) & 1) != 0;
@@ -2761,7 +2761,7 @@ namespace UD7230
         private void btnDIReadPort_Click(object sender, System.EventArgs e)
         {
             uint nValue;
-            Module1.UD_DI_ReadPort(Module1.bg, 0, out nValue);
+            Module1.UD_DI_ReadPort(Module1.hCard, 0, out nValue);
             DIF.Checked = ((nValue >> 15) & 1) != 0;
             DIE.Checked = ((nValue >> 14) & 1) != 0;
             DID.Checked = ((nValue >> 13) & 1) != 0;
@@ -2783,22 +2783,22 @@ namespace UD7230
         private void btnDIReadLine_Click(object sender, System.EventArgs e)
         {
             ushort[] DIBit = new ushort[16];
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 0, out DIBit[0]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 1, out DIBit[1]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 2, out DIBit[2]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 3, out DIBit[3]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 4, out DIBit[4]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 5, out DIBit[5]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 6, out DIBit[6]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 7, out DIBit[7]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 8, out DIBit[8]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 9, out DIBit[9]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 10, out DIBit[10]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 11, out DIBit[11]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 12, out DIBit[12]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 13, out DIBit[13]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 14, out DIBit[14]);
-            Module1.UD_DI_ReadLine(Module1.bg, 0, 15, out DIBit[15]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 0, out DIBit[0]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 1, out DIBit[1]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 2, out DIBit[2]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 3, out DIBit[3]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 4, out DIBit[4]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 5, out DIBit[5]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 6, out DIBit[6]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 7, out DIBit[7]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 8, out DIBit[8]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 9, out DIBit[9]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 10, out DIBit[10]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 11, out DIBit[11]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 12, out DIBit[12]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 13, out DIBit[13]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 14, out DIBit[14]);
+            Module1.UD_DI_ReadLine(Module1.hCard, 0, 15, out DIBit[15]);
             DIF.Checked = DIBit[15] != 0;
             DIE.Checked = DIBit[14] != 0;
             DID.Checked = DIBit[13] != 0;
@@ -2821,7 +2821,7 @@ namespace UD7230
         {
             if (!tmCOS.Enabled)
             {
-                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, COSMask(), out hEvent, false);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, COSMask(), out hEvent, false);
                 tmCOS.Enabled = true;
                 lbCOSLatchCount.Text = "0";
                 btnCheckCOS.Text = "Checking...";
@@ -2835,7 +2835,7 @@ namespace UD7230
                 btnCheckCOS.FlatStyle = FlatStyle.Standard;
                 btnCOSCallback.Enabled = true;
                 IntPtr HandleZero;
-                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, 0, out HandleZero, false);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, 0, out HandleZero, false);
             }
         }
 
@@ -2872,8 +2872,8 @@ namespace UD7230
         {
             if (!DoCOSCallback)
             {
-                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, COSMask(), out hEvent, false);
-                Module1.UD_DIO_INT_EventMessage(Module1.bg, 1, hEvent, IntPtr.Zero, 0, COSEvent);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, COSMask(), out hEvent, false);
+                Module1.UD_DIO_INT_EventMessage(Module1.hCard, 1, hEvent, IntPtr.Zero, 0, COSEvent);
                 lbCOSLatchCount.Text = "0";
                 btnCOSCallback.Text = "Checking...";
                 btnCOSCallback.FlatStyle = FlatStyle.Flat;
@@ -2883,8 +2883,8 @@ namespace UD7230
             else
             {
                 IntPtr HandleZero;
-                Module1.UD_DIO_INT_EventMessage(Module1.bg, 0, IntPtr.Zero, IntPtr.Zero, 0, COSEvent);
-                Module1.UD_DI_SetCOSInterrupt32(Module1.bg, 0, 0, out HandleZero, false);
+                Module1.UD_DIO_INT_EventMessage(Module1.hCard, 0, IntPtr.Zero, IntPtr.Zero, 0, COSEvent);
+                Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, 0, out HandleZero, false);
                 btnCOSCallback.Text = "Check COS w/ Callback";
                 btnCOSCallback.FlatStyle = FlatStyle.Standard;
                 btnCheckCOS.Enabled = true;
@@ -2905,7 +2905,7 @@ namespace UD7230
         private void DisplayCOSData()
         {
             uint COSData;
-            Module1.UD_DI_GetCOSLatchData32(Module1.bg, 0, out COSData);
+            Module1.UD_DI_GetCOSLatchData32(Module1.hCard, 0, out COSData);
             COSLatchDataF.Checked = ((COSData >> 15) & 1) != 0;
             COSLatchDataE.Checked = ((COSData >> 14) & 1) != 0;
             COSLatchDataD.Checked = ((COSData >> 13) & 1) != 0;
@@ -2925,7 +2925,7 @@ namespace UD7230
             lbCOSLatchCount.Text = (UInt32.Parse(lbCOSLatchCount.Text, System.Globalization.NumberStyles.None) + 1).ToString();
             // Registered again for the next change while callback mode is on.
             if (DoCOSCallback)
-                Module1.UD_DIO_INT_EventMessage(Module1.bg, 1, hEvent, IntPtr.Zero, 0, COSEvent);
+                Module1.UD_DIO_INT_EventMessage(Module1.hCard, 1, hEvent, IntPtr.Zero, 0, COSEvent);
         }
     }
 }

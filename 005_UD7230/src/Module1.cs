@@ -10,7 +10,7 @@ namespace UD7230
     /// </summary>
     public static class Module1
     {
-        public static ushort bg; // handle of the registered USB-7230
+        public static ushort hCard; // handle of the registered USB-7230
 
         public static short UD_Device_Scan(out ushort ModuleNum, USBDAQ_DEVICE[] AvailModules) => USBDASK.UD_Device_Scan(out ModuleNum, AvailModules);
         public static short UD_Register_Card(ushort ModuleType, ushort CardID) => USBDASK.UD_Register_Card(ModuleType, CardID);

@@ -25,9 +25,9 @@ namespace UD7230
                 MessageBox.Show("No USB-7230 module found", "UD7230");
                 return;
             }
-            Module1.bg = (ushort)card;
+            Module1.hCard = (ushort)card;
             Application.Run(new MainDlg());
-            Module1.UD_Release_Card(Module1.bg);
+            Module1.UD_Release_Card(Module1.hCard);
         }
     }
 }

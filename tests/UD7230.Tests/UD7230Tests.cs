@@ -31,7 +31,7 @@ public class StartTests
                 if (shown == null)
                     return;
                 Application.Idle -= idle;
-                card = USBDASK.Card(Module1.bg);
+                card = USBDASK.Card(Module1.hCard);
                 shown.Close();
             };
             Application.Idle += idle;
@@ -39,7 +39,7 @@ public class StartTests
             Assert.IsType<MainDlg>(shown);
             Assert.Equal(6, card.ModuleType);
             Assert.Equal(2, card.CardID);
-            Assert.Null(USBDASK.Card(Module1.bg));
+            Assert.Null(USBDASK.Card(Module1.hCard));
         }
         finally
         {
@@ -91,8 +91,8 @@ public class MainDlgTests : IDisposable
     public MainDlgTests()
     {
         USBDASK.Reset();
-        Module1.bg = (ushort)USBDASK.UD_Register_Card(6, 0);
-        card = USBDASK.Card(Module1.bg);
+        Module1.hCard = (ushort)USBDASK.UD_Register_Card(6, 0);
+        card = USBDASK.Card(Module1.hCard);
         form = new MainDlg();
         form.Show();
         Application.DoEvents();
