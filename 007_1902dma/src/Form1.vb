@@ -32,14 +32,14 @@ Public Class Form1
         Dim dlgCard As Object = New DialogCard()
         dlgCard.ShowDialog()
 
-        Dim card_number As UShort = dlgCard.GetCardType()
+        Dim card_type As UShort = dlgCard.GetCardType()
         Dim card_ID As UShort = dlgCard.GetCardID()
 
         If (card_ID = 65535) Then 'User cancel
             End
         End If
 
-        Module_Num = USBDASK.UD_Register_Card(card_number, card_ID)
+        Module_Num = USBDASK.UD_Register_Card(card_type, card_ID)
         If Module_Num < 0 Then
             MessageBox.Show("Register card Fail...")
             End
@@ -106,20 +106,20 @@ Public Class Form1
     Private Sub PlotData()
         Me.pbxDisplay.Refresh()
 
-        Dim YLoc0, Rangeh, wYUnit As Single
+        Dim YLoc0, Rangeh, wXUnit As Single
         Dim chID, index, ptIndex As Integer
         Dim DataPoint As Short
         Dim ptAry(dwDataNum - 1) As PointF
 
         ' This spreads all 10,240 points across the width, about 0.048 px each at 493 px.
-        wYUnit = Me.pbxDisplay.Width / ptAry.Length
+        wXUnit = Me.pbxDisplay.Width / ptAry.Length
         ' The 65,536 counts of a signed 16-bit sample span 97% of the box height, so full scale
         ' (±10 V) stays just inside the top and bottom edges.
         Rangeh = Me.pbxDisplay.Height * 0.97 / (65536)
         YLoc0 = Me.pbxDisplay.Height / 2
 
         For index = ptAry.GetLowerBound(0) To ptAry.GetUpperBound(0)
-            ptAry(index).X = index * wYUnit
+            ptAry(index).X = index * wXUnit
         Next
 
         For chID = 0 To (wSelectedChans - 1)
