@@ -103,7 +103,7 @@ Public Class Form1
 
     Private Sub Form1_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Dim Result As Int16
-        Dim AiError As UInt32
+        Dim AccessCnt As UInt32
 
         gr.Dispose()
 
@@ -113,7 +113,7 @@ Public Class Form1
         End If
 
         If (Module_Num >= 0) Then
-            Result = USBDASK.UD_AI_AsyncClear(Module_Num, AiError)
+            Result = USBDASK.UD_AI_AsyncClear(Module_Num, AccessCnt)
             USBDASK.UD_Release_Card(Module_Num)
         End If
     End Sub
@@ -162,7 +162,7 @@ Public Class Form1
             Dim hAiBuf As GCHandle = GCHandle.Alloc(AiBuf, GCHandleType.Pinned)
             Yvalue = Marshal.ReadInt16(hAiBuf.AddrOfPinnedObject(), idx)      ' buffer data variable
             hAiBuf.Free()
-            newPointArray(0).Y = CSng(YBias - (Yvalue * YScale))
+            newPointArray(0).Y = YBias - (Yvalue * YScale)
 
             If (wIndex_X > 0) Then      ' wIndex_X =0 means the new point is the first point.  No line can be drawn with only one point
                 Select Case ChanIndex   ' 0,1,2,3 for 4 channels data
