@@ -10,16 +10,11 @@ namespace ai
       static void Main(string[] args)
       {
 
-         // Passed to the file read as the count of scans per request, so each half-buffer written
-         // holds 20 * 1024 = 20480 scans.
-         int dwSampleRateHz = 20 * 1024;
-
-         // Reused as the channel count: it sizes Channels and Gains and is the number of channels
-         // read. It is not a rate.
-         ushort wSampleRateHz = 1;
+         // The channel count: it sizes Channels and Gains and is the number of channels read.
+         ushort wNumChans = 1;
          // Base clock used only for the printed rate. With an interval count of 1600 it prints
          // 80000000 / 1600 = 50,000.000 Hz.
-         double dSampleRateHz = 80000000;
+         double dTimeBaseHz = 80000000;
          ushort wCardNumber = 0;
          short saRetVal = 0;
 
@@ -37,16 +32,17 @@ namespace ai
          uint dwSyncDelayLoop = 0;
 
          // Scales with the channel count, so with 1 channel it is 1600.
-         ushort wIntervalSampleCount = (ushort)(1600 * wSampleRateHz);
+         ushort wIntervalSampleCount = (ushort)(1600 * wNumChans);
          uint dwAdcTimerPeriod = 1600;
-         uint scans_per_request = (uint)dwSampleRateHz;
-         ushort wSamplesTransferred = wSampleRateHz;
-         ushort[] Channels = new ushort[wSampleRateHz];
-         ushort[] Gains = new ushort[wSampleRateHz];
+         // Passed to the file read as the count of scans per request, so each half-buffer written
+         // holds 20 * 1024 = 20480 scans.
+         uint scans_per_request = 20 * 1024;
+         ushort[] Channels = new ushort[wNumChans];
+         ushort[] Gains = new ushort[wNumChans];
 
          byte Half_Ready;
          byte Buffer_No;
-         uint userStatus = 0;
+         uint dwAccessCnt = 0;
          uint HalfReady_Flag = 0;
 
          string szFileName = "ai_data";
@@ -54,8 +50,8 @@ namespace ai
          ushort ch = 0;
 
 
-         // With wSamplesTransferred = 1 this runs once, mapping channel 0 with gain 1.
-         for (ch = 0; ch <= wSamplesTransferred - 1; ch++)
+         // With wNumChans = 1 this runs once, mapping channel 0 with gain 1.
+         for (ch = 0; ch <= wNumChans - 1; ch++)
          {
             Channels[ch] = ch;
             Gains[ch] = 1;
@@ -67,8 +63,8 @@ namespace ai
    
          ----------------------------------------------------------*/
 
-         Console.WriteLine(string.Format("This sample performs infinite AI acquisition from AI0 and AI1"));
-         Console.WriteLine("at {0:n3} Hz scan rate by Double buffer mode.", dSampleRateHz / wIntervalSampleCount);
+         Console.WriteLine("This sample performs infinite AI acquisition from AI0 and AI1");
+         Console.WriteLine("at {0:n3} Hz scan rate by Double buffer mode.", dTimeBaseHz / wIntervalSampleCount);
 
          Console.WriteLine("Module Type? (1) USB-1902   (2) USB-1903   (3) USB-1901: ");
          ushort wModuleType;
@@ -110,7 +106,7 @@ namespace ai
          for (ch = 0; ch <= wTotalDevices - 1; ch++)
             if (UsbDevice[ch].wModuleType == wModuleType)
             {
-               wID = (ushort)UsbDevice[ch].wCardID;
+               wID = UsbDevice[ch].wCardID;
                break;
             }
 
@@ -179,7 +175,7 @@ namespace ai
          }
 
          // The last two arguments are passed literally as 0 and 2 and have no names here.
-         saRetVal = USBDASK.UD_AI_ContReadMultiChannelsToFile(wCardNumber, wSamplesTransferred, Channels, Gains, szFileName, scans_per_request, 0, 2);
+         saRetVal = USBDASK.UD_AI_ContReadMultiChannelsToFile(wCardNumber, wNumChans, Channels, Gains, szFileName, scans_per_request, 0, 2);
          if (saRetVal < 0) // Have some error
          {
             Console.WriteLine("UD_AI_ContReadMultiChannelsToFile Error: {0}\r\n", saRetVal);
@@ -199,7 +195,7 @@ namespace ai
                Console.WriteLine("AI_AsyncDblBufferHalfReady Error: {0}\r\n", saRetVal);
                // A read is running when polling fails, so it is cleared before the card is
                // released.
-               USBDASK.UD_AI_AsyncClear(wCardNumber, out userStatus);
+               USBDASK.UD_AI_AsyncClear(wCardNumber, out dwAccessCnt);
                USBDASK.UD_Release_Card(wCardNumber);
                Environment.Exit(1);
             }
@@ -230,7 +226,7 @@ namespace ai
                if (saRetVal < 0)
                {
                   Console.WriteLine("AI_AsyncDblBufferToFile Error: {0}\r\n", saRetVal);
-                  USBDASK.UD_AI_AsyncClear(wCardNumber, out userStatus);
+                  USBDASK.UD_AI_AsyncClear(wCardNumber, out dwAccessCnt);
                   USBDASK.UD_Release_Card(wCardNumber);
                   Environment.Exit(1);
                }
@@ -249,7 +245,7 @@ namespace ai
 
          ---------------------------------------------------------------*/
 
-         saRetVal = USBDASK.UD_AI_AsyncClear(wCardNumber, out userStatus);
+         saRetVal = USBDASK.UD_AI_AsyncClear(wCardNumber, out dwAccessCnt);
          if (saRetVal < 0)
          {
             Console.WriteLine("AI_AsyncClear Error: {0}\r\n", saRetVal);
@@ -262,11 +258,11 @@ namespace ai
          // holding the remainder.
          if (HalfReady_Flag == 0)
          {
-            Console.WriteLine("\r\nLast {0} samples of Buffer0 had been written to {1}.dat file...\r\n", userStatus, szFileName);
+            Console.WriteLine("\r\nLast {0} samples of Buffer0 had been written to {1}.dat file...\r\n", dwAccessCnt, szFileName);
          }
          else
          {
-            Console.WriteLine("\r\nLast {0} samples of Buffer1 had been written to {1}.dat file...\r\n", userStatus, szFileName);
+            Console.WriteLine("\r\nLast {0} samples of Buffer1 had been written to {1}.dat file...\r\n", dwAccessCnt, szFileName);
          }
 
          /*---------------------------------------------------------
