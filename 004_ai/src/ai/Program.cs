@@ -54,12 +54,11 @@ namespace ai
             uint TrigCount = 1600;
             uint wOffset;
             byte stopped = 0;
-            uint accesscnt = 0;
 
-            Console.WriteLine(String.Format("This sample performs infinite AI acquisition from AI0"));
+            Console.WriteLine("This sample performs infinite AI acquisition from AI0");
             // With frequency 80e6 and Packet 1600, the printed rate is 80,000,000 / 1600 =
             // 50,000.000 Hz.
-            Console.WriteLine("at {0:n3} Hz scan rate by Oneshot mode.", (double)(frequency / Packet));
+            Console.WriteLine("at {0:n3} Hz scan rate by Oneshot mode.", frequency / Packet);
             Console.WriteLine("Module Type? (1) USB-1902   (2) USB-1903   (3) USB-1901: ");
 
             ConsoleKeyInfo key = Console.ReadKey();
@@ -95,11 +94,11 @@ namespace ai
             // DevCount is unsigned, so if the scan reports zero modules, DevCount - 1 promotes to
             // int -1 and the loop body never runs; wCardNumber stays 0xFFFF and the check below
             // exits.
-            for (accesscnt = 0; accesscnt <= (DevCount - 1); accesscnt++)
+            for (uint i = 0; i <= (DevCount - 1); i++)
             {
-                if (modules[accesscnt].wModuleType == wCardType)
+                if (modules[i].wModuleType == wCardType)
                 {
-                    wCardNumber = modules[accesscnt].wCardID;
+                    wCardNumber = modules[i].wCardID;
                     break;
                 }
             }
