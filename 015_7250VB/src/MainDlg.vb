@@ -258,14 +258,14 @@ Partial Public Class MainDlg
         USBDASK.UD_DI_ReadLine(CardIDDlg.m_hCard, 0, 5, lineData(5))
         USBDASK.UD_DI_ReadLine(CardIDDlg.m_hCard, 0, 6, lineData(6))
         USBDASK.UD_DI_ReadLine(CardIDDlg.m_hCard, 0, 7, lineData(7))
-        DI7.Checked = Convert.ToBoolean(lineData(7) <> 0)
-        DI6.Checked = Convert.ToBoolean(lineData(6) <> 0)
-        DI5.Checked = Convert.ToBoolean(lineData(5) <> 0)
-        DI4.Checked = Convert.ToBoolean(lineData(4) <> 0)
-        DI3.Checked = Convert.ToBoolean(lineData(3) <> 0)
-        DI2.Checked = Convert.ToBoolean(lineData(2) <> 0)
-        DI1.Checked = Convert.ToBoolean(lineData(1) <> 0)
-        DI0.Checked = Convert.ToBoolean(lineData(0) <> 0)
+        DI7.Checked = lineData(7) <> 0
+        DI6.Checked = lineData(6) <> 0
+        DI5.Checked = lineData(5) <> 0
+        DI4.Checked = lineData(4) <> 0
+        DI3.Checked = lineData(3) <> 0
+        DI2.Checked = lineData(2) <> 0
+        DI1.Checked = lineData(1) <> 0
+        DI0.Checked = lineData(0) <> 0
     End Sub
 
     ''' <summary>
