@@ -411,8 +411,7 @@ Partial Public Class MainDlg
         ' The callback is registered again after every latch read, but only while DoCOSCallback is
         ' set. Clearing the flag in btnCOSCallback_Click is what stops this re-registration.
         If DoCOSCallback Then
-            Dim nullHandle As IntPtr = IntPtr.Zero
-            USBDASK.UD_DIO_INT_EventMessage(CardIDDlg.m_hCard, 1, hEvent, nullHandle, 0UI, COSCallbackAddr)
+            USBDASK.UD_DIO_INT_EventMessage(CardIDDlg.m_hCard, 1, hEvent, IntPtr.Zero, 0UI, COSCallbackAddr)
         End If
     End Sub
 
