@@ -4,7 +4,7 @@ Partial Public Class MainDlg
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' The D0W* boxes are written and the DOR* boxes show what is read back. The last hex digit of
+    ''' The DOW* boxes are written and the DOR* boxes show what is read back. The last hex digit of
     ''' each name is its bit number, so A to F stand for bits 10 to 15.
     ''' </summary>
     Private WithEvents DORD As System.Windows.Forms.CheckBox
