@@ -252,7 +252,7 @@ Partial Public Class MainDlg
         ' blocked. A return of 0 (WAIT_OBJECT_0) means the event is signaled; any other result
         ' skips this tick. The latch and the count update at most once per tick, however many
         ' changes happened in between.
-        If WaitForSingleObject(hEvent, 0) = 0 Then ' If COS interrupt occurs
+        If WaitForSingleObject(hEvent, 0) = WAIT_OBJECT_0 Then ' If COS interrupt occurs
             USBDASK.UD_DI_GetCOSLatchData32(CardIDDlg.m_hCard, 0, COSData)
             COSLatchDataF.Checked = Convert.ToBoolean((COSData >> 15) And 1)
             COSLatchDataE.Checked = Convert.ToBoolean((COSData >> 14) And 1)
@@ -282,8 +282,6 @@ Partial Public Class MainDlg
 #Region "Callback"
 
     Private Sub btnCOSCallback_Click(sender As System.Object, e As System.EventArgs) Handles btnCOSCallback.Click
-        ' No window receives a message; the driver notifies through the callback only.
-        Dim hWndZero As IntPtr = IntPtr.Zero
         If Not DoCOSCallback Then
             Dim Mask As UInteger ' Enable COS interrupt
             ' Built the same way as the timer-mode mask: box n is bit n.
@@ -308,7 +306,7 @@ Partial Public Class MainDlg
             ' The interrupt is set with hEvent before the callback is registered on that same
             ' event. Mode 1 registers and mode 0 unregisters. No window handle is given, so
             ' notification comes only through COSCallbackAddr.
-            USBDASK.UD_DIO_INT_EventMessage(CardIDDlg.m_hCard, 1, hEvent, hWndZero, 0, COSCallbackAddr)
+            USBDASK.UD_DIO_INT_EventMessage(CardIDDlg.m_hCard, 1, hEvent, IntPtr.Zero, 0, COSCallbackAddr)
             ' Reinitialize for UI
             lbCOSLatchCount.Text = "0"
             btnCOSCallback.Text = "Checking..."
@@ -365,8 +363,7 @@ Partial Public Class MainDlg
         ' Click handling and this method both run on the UI thread, so an event delivered after
         ' Stop sees False here and does not register again.
         If DoCOSCallback Then
-            Dim HandleZero As IntPtr = IntPtr.Zero
-            USBDASK.UD_DIO_INT_EventMessage(CardIDDlg.m_hCard, 1, hEvent, HandleZero, 0, COSCallbackAddr)
+            USBDASK.UD_DIO_INT_EventMessage(CardIDDlg.m_hCard, 1, hEvent, IntPtr.Zero, 0, COSCallbackAddr)
         End If
     End Sub
 
