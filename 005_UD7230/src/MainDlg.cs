@@ -2513,22 +2513,22 @@ namespace UD7230
 
         private void btnWriteLine_Click(object sender, System.EventArgs e)
 		{
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 0, (ushort)(DOW0.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 1, (ushort)(DOW1.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 2, (ushort)(DOW2.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 3, (ushort)(DOW3.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 4, (ushort)(DOW4.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 5, (ushort)(DOW5.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 6, (ushort)(DOW6.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 7, (ushort)(DOW7.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 8, (ushort)(DOW8.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 9, (ushort)(DOW9.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 10, (ushort)(DOWA.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 11, (ushort)(DOWB.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 12, (ushort)(DOWC.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 13, (ushort)(DOWD.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 14, (ushort)(DOWE.Checked ? 1 : 0));
-            UD7230.Module1.UD_DO_WriteLine(Module1.hCard, 0, 15, (ushort)(DOWF.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 0, (ushort)(DOW0.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 1, (ushort)(DOW1.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 2, (ushort)(DOW2.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 3, (ushort)(DOW3.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 4, (ushort)(DOW4.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 5, (ushort)(DOW5.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 6, (ushort)(DOW6.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 7, (ushort)(DOW7.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 8, (ushort)(DOW8.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 9, (ushort)(DOW9.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 10, (ushort)(DOWA.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 11, (ushort)(DOWB.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 12, (ushort)(DOWC.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 13, (ushort)(DOWD.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 14, (ushort)(DOWE.Checked ? 1 : 0));
+            Module1.UD_DO_WriteLine(Module1.hCard, 0, 15, (ushort)(DOWF.Checked ? 1 : 0));
 		}
 
 		private void btnCtr0_Click(object sender, System.EventArgs e)
