@@ -12,7 +12,7 @@ Public Class Form1
     ''' The period and duty formulas treat both register values as counts of TIMEBASE ticks.
     ''' </summary>
     Private m_dwLReg1_Val As UInt32                 'Main value
-    Private m_dwLReg2_Va1 As UInt32                 'Sub value
+    Private m_dwLReg2_Val As UInt32                 'Sub value
     Private m_GPTCMode As UInt32                    'GPTC mode
     Private m_dwPulseCount As UInt32                'Pulse count
     ''' <summary>
@@ -106,7 +106,7 @@ Public Class Form1
                 m_GPTCMode = 8   '8: Continuous Pulse Train Generation with Gated
                 m_wSrcCtrl = 2
                 m_dwLReg1_Val = &H2625A00       '40MHz, unit are Hertz
-                m_dwLReg2_Va1 = 10
+                m_dwLReg2_Val = 10
                 ' The period is Reg1 + Reg1 ticks. Here that is 80,000,000 / (40,000,000 +
                 ' 40,000,000) = 1 Hz. The sum is UInt32 arithmetic, so Reg1 must stay at or below
                 ' 2,147,483,647.
@@ -119,7 +119,7 @@ Public Class Form1
                 m_wSrcCtrl = 2
 
                 m_dwLReg1_Val = &H2625A00       '40MHz, unit are Hertz
-                m_dwLReg2_Va1 = 10
+                m_dwLReg2_Val = 10
 
                 Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg1_Val)
                 TextBox6.Text = String.Format("Wait trigger to generate, out rate: {0:n6} Hz, pulse train...", dPulseRate)
@@ -130,13 +130,13 @@ Public Class Form1
                 m_wSrcCtrl = 2
 
                 m_dwLReg1_Val = &H1312D00    '20MHz, unit are Hertz
-                m_dwLReg2_Va1 = &H3938700     '60MHz, unit are Hertz
+                m_dwLReg2_Val = &H3938700     '60MHz, unit are Hertz
 
                 ' The high part is Reg2 out of the Reg1 + Reg2 period: 60,000,000 * 100 /
                 ' 80,000,000 = 75%, at 80,000,000 / 80,000,000 = 1 Hz. Reg1 + Reg2 is added as
                 ' UInt32 and must fit in it.
-                Dim dDutyCycle As Double = CDbl(m_dwLReg2_Va1) * 100 / (m_dwLReg1_Val + m_dwLReg2_Va1)
-                Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg2_Va1)
+                Dim dDutyCycle As Double = CDbl(m_dwLReg2_Val) * 100 / (m_dwLReg1_Val + m_dwLReg2_Val)
+                Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg2_Val)
                 TextBox6.Text = String.Format("Out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train will be generated ...", dPulseRate, dDutyCycle)
                 TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin while GATED pin is high."
 
@@ -145,10 +145,10 @@ Public Class Form1
                 m_wSrcCtrl = 2
 
                 m_dwLReg1_Val = &H1312D00    '20MHz, unit are Hertz
-                m_dwLReg2_Va1 = &H3938700     '60MHz, unit are Hertz
+                m_dwLReg2_Val = &H3938700     '60MHz, unit are Hertz
 
-                Dim dDutyCycle As Double = CDbl(m_dwLReg2_Va1) * 100 / (m_dwLReg1_Val + m_dwLReg2_Va1)
-                Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg2_Va1)
+                Dim dDutyCycle As Double = CDbl(m_dwLReg2_Val) * 100 / (m_dwLReg1_Val + m_dwLReg2_Val)
+                Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg2_Val)
                 TextBox6.Text = String.Format("Wait trigger to generate, out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train...", dPulseRate, dDutyCycle)
                 TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin if trigger is comming from GPTC/GATED pin."
 
@@ -157,10 +157,10 @@ Public Class Form1
                 ' This is the only generation mode set up with source control 0.
                 m_wSrcCtrl = 0
                 m_dwLReg1_Val = &H1312D00       '20MHz, unit are Hertz
-                m_dwLReg2_Va1 = &H3938700        '60MHz, unit are Hertz
+                m_dwLReg2_Val = &H3938700        '60MHz, unit are Hertz
 
-                Dim dDutyCycle As Double = CDbl(m_dwLReg2_Va1) * 100 / (m_dwLReg1_Val + m_dwLReg2_Va1)
-                Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg2_Va1)
+                Dim dDutyCycle As Double = CDbl(m_dwLReg2_Val) * 100 / (m_dwLReg1_Val + m_dwLReg2_Val)
+                Dim dPulseRate As Double = CDbl(TIMEBASE) / (m_dwLReg1_Val + m_dwLReg2_Val)
                 TextBox6.Text = String.Format("40 Pules will be generated, out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train...", dPulseRate, dDutyCycle)
                 TextBox7.Text = ""
         End Select
@@ -240,7 +240,7 @@ Public Class Form1
     Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
         'Simple Gated Event Count Mode
         m_dwLReg1_Val = &H7FFFFFFF
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
         m_GPTCMode = 1
@@ -254,7 +254,7 @@ Public Class Form1
     Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton2.CheckedChanged
         'Pulse Measurement Mode
         m_dwLReg1_Val = 0
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
         m_GPTCMode = 2
@@ -270,7 +270,7 @@ Public Class Form1
     Private Sub RadioButton3_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton3.CheckedChanged
         'Pulse Generation Mode
         m_dwLReg1_Val = 40000000
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
         m_GPTCMode = 2
@@ -286,7 +286,7 @@ Public Class Form1
     Private Sub RadioButton4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton4.CheckedChanged
         'Pulse Train Generation Mode
         m_dwLReg1_Val = 0
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
         m_dwPulseCount = 1
@@ -311,14 +311,14 @@ Public Class Form1
             '********************************************************************************************************
             'Simple Gated Event Count Mode
             m_dwLReg1_Val = &H7FFFFFFF
-            m_dwLReg2_Va1 = 0
+            m_dwLReg2_Val = 0
             m_wSrcCtrl = 0
             m_wPolCtrl = 0
             m_GPTCMode = 1
             ' The second assignment to source control wins, so 2 is what gets sent.
             m_wSrcCtrl = 2
             '2147483647
-            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If wRetCode < 0 Then
                 MessageBox.Show(String.Format("UD_GPTC_Setup Error: {0}", wRetCode))
                 Return
@@ -356,7 +356,7 @@ Public Class Form1
             Timer2.Enabled = False
         Else    'Stopped    If (m_bRunning1 = 0)
 
-            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If wRetCode < 0 Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", wRetCode))
                 Return
@@ -391,7 +391,7 @@ Public Class Form1
             m_bRunning2 = 0
             Me.Button3.Text = "Start"
         Else
-            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If wRetCode < 0 Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", wRetCode))
                 Return
@@ -431,7 +431,7 @@ Public Class Form1
             Button4.Text = "Start"
         Else        'If Stopped
             '/* setup gptc function  */
-            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            wRetCode = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If (wRetCode < 0) Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", wRetCode))
                 Return
