@@ -18,7 +18,7 @@ Public Class Form1
 
         Dim wDev As Integer
 
-        'Get the card ID of the selected USB Module by using DLLFunctionG.
+        'Get the card ID of the selected USB Module by using USBDASK.
         Dim ret As Short
         ret = USBDASK.UD_Device_Scan(wModuleNum, AvailModules)   'Detecting present USB DAQ modules in the system and storing the module information in the AvailModules array
         If ret <> 0 Then
