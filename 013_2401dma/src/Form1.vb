@@ -108,8 +108,8 @@ Public Class Form1
     Private Sub UIntCastInt(ByVal dwUINT As UInt32, ByRef dwINT As Int32)
         If (dwUINT > 2147483647) Then
             dwUINT -= 1
-            Dim folp As Int32 = Not dwUINT
-            dwINT = 0 - folp
+            Dim inverted As Int32 = Not dwUINT
+            dwINT = 0 - inverted
         Else
             dwINT = dwUINT
         End If
