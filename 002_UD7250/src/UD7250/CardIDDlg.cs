@@ -130,10 +130,10 @@ namespace UD7250
         /// </summary>
         private void btnOK_Click(object sender, EventArgs e)
         {
-            Module1.fi = (ushort)Module1.UD_Register_Card(5, Convert.ToUInt16(this.cbID.SelectedItem));
+            Module1.hCard = (ushort)Module1.UD_Register_Card(5, Convert.ToUInt16(this.cbID.SelectedItem));
             this.Hide();
             new MainDlg().ShowDialog();
-            Module1.UD_Release_Card(Module1.fi);
+            Module1.UD_Release_Card(Module1.hCard);
             this.Close();
         }
 

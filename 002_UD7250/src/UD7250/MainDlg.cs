@@ -1705,7 +1705,7 @@ namespace UD7250
 
             // The returned error code is kept but not checked, so a failed write leaves the UI
             // showing a state the relays may not have.
-            udErr = Module1.UD_DO_WritePort(Module1.fi, 0, writePortValue);
+            udErr = Module1.UD_DO_WritePort(Module1.hCard, 0, writePortValue);
         }
         private void btnWriteLine_Click(object sender, System.EventArgs e)
         {
@@ -1716,28 +1716,28 @@ namespace UD7250
             // instead of all at once as with Write Port. A failure on one line does not stop the
             // rest.
             writePortValue = Convert.ToUInt16(RelayControl0.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 0, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 0, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl1.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 1, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 1, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl2.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 2, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 2, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl3.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 3, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 3, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl4.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 4, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 4, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl5.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 5, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 5, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl6.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 6, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 6, writePortValue); 
 
             writePortValue = Convert.ToUInt16(RelayControl7.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.fi, 0, 7, writePortValue); 
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 7, writePortValue); 
         }
         private void btnCtr0_Click(object sender, System.EventArgs e)
         {
@@ -1754,7 +1754,7 @@ namespace UD7250
             if (Ctr0Pol.Checked)
                 Mode |= 0x8;
 
-            udErr = Module1.UD_CTR_Control(Module1.fi, 0, Mode);
+            udErr = Module1.UD_CTR_Control(Module1.hCard, 0, Mode);
         }
         private void btnCtr1_Click(object sender, System.EventArgs e)
         {
@@ -1770,7 +1770,7 @@ namespace UD7250
             if (Ctr1Pol.Checked)
                 Mode |= 0x8;
 
-            udErr = Module1.UD_CTR_Control(Module1.fi, 1, Mode);
+            udErr = Module1.UD_CTR_Control(Module1.hCard, 1, Mode);
         }
         private void btnCtr0MinPW_Click(object sender, System.EventArgs e)
         {
@@ -1782,7 +1782,7 @@ namespace UD7250
             // box is cleared with nothing sent. The unit is 1/48 MHz, so 48 gives one microsecond.
             if ( ushort.TryParse( tbCtr0MinPW.Text, System.Globalization.NumberStyles.None, null, out minPW ) )
             {
-                udErr = Module1.UD_CTR_SetupMinPulseWidth(Module1.fi, 0, minPW);
+                udErr = Module1.UD_CTR_SetupMinPulseWidth(Module1.hCard, 0, minPW);
             }
             else
             {
@@ -1797,7 +1797,7 @@ namespace UD7250
             // Same parse rules and units as counter 0.
             if ( ushort.TryParse( tbCtr1MinPW.Text, System.Globalization.NumberStyles.None, null, out minPW ) )
             {
-                udErr = Module1.UD_CTR_SetupMinPulseWidth(Module1.fi, 1, minPW);
+                udErr = Module1.UD_CTR_SetupMinPulseWidth(Module1.hCard, 1, minPW);
             }
             else
             {
@@ -1812,7 +1812,7 @@ namespace UD7250
             // Same 0..65535 parse rule; one width applies to the whole DI port.
             if (ushort.TryParse(tbDIMinPW.Text, System.Globalization.NumberStyles.None, null, out minPW))
             {
-                udErr = Module1.UD_DI_SetupMinPulseWidth(Module1.fi, minPW);
+                udErr = Module1.UD_DI_SetupMinPulseWidth(Module1.hCard, minPW);
             }
             else
             {
@@ -1835,7 +1835,7 @@ namespace UD7250
             if (DIFtrEn0.Checked) mode |= (1u << 0);
 
             // The error code is ignored here too.
-            udErr = Module1.UD_DI_Control(Module1.fi, 0, mode);
+            udErr = Module1.UD_DI_Control(Module1.hCard, 0, mode);
         }
         private void COSCallback()
 		{
@@ -1851,7 +1851,7 @@ namespace UD7250
             UD_ERR udErr;
 
             // Bit n of the port value is shown in RelayStatus n.
-            udErr = Module1.UD_DO_ReadPort(Module1.fi, 0, out readPortValue);
+            udErr = Module1.UD_DO_ReadPort(Module1.hCard, 0, out readPortValue);
             RelayStatus7.Checked = Convert.ToBoolean((readPortValue >> 7) & 0x1);
             RelayStatus6.Checked = Convert.ToBoolean((readPortValue >> 6) & 0x1);
             RelayStatus5.Checked = Convert.ToBoolean((readPortValue >> 5) & 0x1);
@@ -1867,14 +1867,14 @@ namespace UD7250
             UD_ERR udErr;
 
             // One relay per call; any nonzero line value shows as on.
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 0, out readLineValue[0]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 1, out readLineValue[1]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 2, out readLineValue[2]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 3, out readLineValue[3]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 4, out readLineValue[4]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 5, out readLineValue[5]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 6, out readLineValue[6]);
-            udErr = Module1.UD_DO_ReadLine(Module1.fi, 0, 7, out readLineValue[7]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 0, out readLineValue[0]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 1, out readLineValue[1]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 2, out readLineValue[2]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 3, out readLineValue[3]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 4, out readLineValue[4]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 5, out readLineValue[5]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 6, out readLineValue[6]);
+            udErr = Module1.UD_DO_ReadLine(Module1.hCard, 0, 7, out readLineValue[7]);
             RelayStatus7.Checked = readLineValue[7] != 0;
             RelayStatus6.Checked = readLineValue[6] != 0;
             RelayStatus5.Checked = readLineValue[5] != 0;
@@ -1890,8 +1890,8 @@ namespace UD7250
             double frequency;
             UD_ERR udErr;
 
-            udErr = Module1.UD_CTR_ReadRisingEdgeCounter(Module1.fi, 0, out risingEdgeCount);
-            udErr = Module1.UD_CTR_ReadFrequency(Module1.fi, 0, out frequency);
+            udErr = Module1.UD_CTR_ReadRisingEdgeCounter(Module1.hCard, 0, out risingEdgeCount);
+            udErr = Module1.UD_CTR_ReadFrequency(Module1.hCard, 0, out frequency);
             tbRisnum0.Text = risingEdgeCount.ToString();
             tbFreq0.Text = frequency.ToString();
         }
@@ -1901,8 +1901,8 @@ namespace UD7250
             double frequency;
             UD_ERR udErr;
 
-            udErr = Module1.UD_CTR_ReadRisingEdgeCounter(Module1.fi, 1, out risingEdgeCount);
-            udErr = Module1.UD_CTR_ReadFrequency(Module1.fi, 1, out frequency);
+            udErr = Module1.UD_CTR_ReadRisingEdgeCounter(Module1.hCard, 1, out risingEdgeCount);
+            udErr = Module1.UD_CTR_ReadFrequency(Module1.hCard, 1, out frequency);
             tbRisnum1.Text = risingEdgeCount.ToString();
             tbFreq1.Text = frequency.ToString();
         }
@@ -1920,14 +1920,14 @@ namespace UD7250
             initPattern |= Convert.ToUInt32(DOSetInitPtn2.Checked) << 2;
             initPattern |= Convert.ToUInt32(DOSetInitPtn1.Checked) << 1;
             initPattern |= Convert.ToUInt32(DOSetInitPtn0.Checked) << 0;
-            udErr = Module1.UD_DO_SetInitPattern(Module1.fi, 0, initPattern);
+            udErr = Module1.UD_DO_SetInitPattern(Module1.hCard, 0, initPattern);
         }
         private void btnDOGetInitPtn_Click(object sender, System.EventArgs e)
         {
             uint initPattern;
             UD_ERR udErr;
 
-            udErr = Module1.UD_DO_GetInitPattern(Module1.fi, 0, out initPattern);
+            udErr = Module1.UD_DO_GetInitPattern(Module1.hCard, 0, out initPattern);
             DOGetInitPtn7.Checked = Convert.ToBoolean((initPattern >> 7) & 0x1);
             DOGetInitPtn6.Checked = Convert.ToBoolean((initPattern >> 6) & 0x1);
             DOGetInitPtn5.Checked = Convert.ToBoolean((initPattern >> 5) & 0x1);
@@ -1942,7 +1942,7 @@ namespace UD7250
             uint readPortValue;
             UD_ERR udErr;
 
-            udErr = Module1.UD_DI_ReadPort(Module1.fi, 0, out readPortValue);
+            udErr = Module1.UD_DI_ReadPort(Module1.hCard, 0, out readPortValue);
             DI7.Checked = Convert.ToBoolean((readPortValue >> 7) & 0x1);
             DI6.Checked = Convert.ToBoolean((readPortValue >> 6) & 0x1);
             DI5.Checked = Convert.ToBoolean((readPortValue >> 5) & 0x1);
@@ -1957,14 +1957,14 @@ namespace UD7250
             ushort[] readLineValue = new ushort[8];
             UD_ERR udErr;
 
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 0, out readLineValue[0]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 1, out readLineValue[1]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 2, out readLineValue[2]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 3, out readLineValue[3]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 4, out readLineValue[4]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 5, out readLineValue[5]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 6, out readLineValue[6]);
-            udErr = Module1.UD_DI_ReadLine(Module1.fi, 0, 7, out readLineValue[7]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 0, out readLineValue[0]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 1, out readLineValue[1]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 2, out readLineValue[2]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 3, out readLineValue[3]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 4, out readLineValue[4]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 5, out readLineValue[5]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 6, out readLineValue[6]);
+            udErr = Module1.UD_DI_ReadLine(Module1.hCard, 0, 7, out readLineValue[7]);
             DI7.Checked = readLineValue[7] != 0;
             DI6.Checked = readLineValue[6] != 0;
             DI5.Checked = readLineValue[5] != 0;
@@ -1998,7 +1998,7 @@ namespace UD7250
             // disabled meanwhile. tmCOS ticks at the default 100 ms.
             if (!tmCOS.Enabled)
             {
-                udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, COSMask(), out hEvent, false);
+                udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, COSMask(), out hEvent, false);
                 tmCOS.Enabled = true;
                 lbCOSLatchCount.Text = "0";
                 btnCheckCOS.Text = "Checking...";
@@ -2010,7 +2010,7 @@ namespace UD7250
             btnCheckCOS.Text = "Check COS w/ Timer";
             btnCheckCOS.FlatStyle = FlatStyle.Standard;
             btnCOSCallback.Enabled = true;
-            udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, 0, out nullHandle, false);
+            udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, 0, out nullHandle, false);
         }
         private void tmCOS_Tick(object sender, System.EventArgs e)
         {
@@ -2030,8 +2030,8 @@ namespace UD7250
             // unregisters it (mode 0), then clears the mask.
             if (!DoCOSCallback)
             {
-                udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, COSMask(), out hEvent, false);
-                udErr = Module1.UD_DIO_INT_EventMessage(Module1.fi, 1, hEvent, nullHandle, 0, COSEvent);
+                udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, COSMask(), out hEvent, false);
+                udErr = Module1.UD_DIO_INT_EventMessage(Module1.hCard, 1, hEvent, nullHandle, 0, COSEvent);
                 lbCOSLatchCount.Text = "0";
                 btnCOSCallback.Text = "Checking...";
                 btnCOSCallback.FlatStyle = FlatStyle.Flat;
@@ -2039,8 +2039,8 @@ namespace UD7250
                 DoCOSCallback = true;
                 return;
             }
-            udErr = Module1.UD_DIO_INT_EventMessage(Module1.fi, 0, nullHandle, nullHandle, 0, COSEvent);
-            udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.fi, 0, 0, out nullHandle, false);
+            udErr = Module1.UD_DIO_INT_EventMessage(Module1.hCard, 0, nullHandle, nullHandle, 0, COSEvent);
+            udErr = Module1.UD_DI_SetCOSInterrupt32(Module1.hCard, 0, 0, out nullHandle, false);
             btnCOSCallback.Text = "Check COS w/ Callback";
             btnCOSCallback.FlatStyle = FlatStyle.Standard;
             btnCheckCOS.Enabled = true;
@@ -2051,7 +2051,7 @@ namespace UD7250
             uint latchData;
             UD_ERR udErr;
 
-            udErr = Module1.UD_DI_GetCOSLatchData32(Module1.fi, 0, out latchData);
+            udErr = Module1.UD_DI_GetCOSLatchData32(Module1.hCard, 0, out latchData);
             COSLatchData7.Checked = Convert.ToBoolean((latchData >> 7) & 0x1);
             COSLatchData6.Checked = Convert.ToBoolean((latchData >> 6) & 0x1);
             COSLatchData5.Checked = Convert.ToBoolean((latchData >> 5) & 0x1);
@@ -2064,7 +2064,7 @@ namespace UD7250
             // The callback serves one change only, so it is registered again while armed.
             if (DoCOSCallback)
             {
-                udErr = Module1.UD_DIO_INT_EventMessage(Module1.fi, 1, hEvent, IntPtr.Zero, 0, COSEvent);
+                udErr = Module1.UD_DIO_INT_EventMessage(Module1.hCard, 1, hEvent, IntPtr.Zero, 0, COSEvent);
             }
         }
     }

@@ -18,7 +18,7 @@ namespace UD7250
     /// </summary>
     public static class Module1
     {
-        public static ushort fi; // handle of the registered USB-7250
+        public static ushort hCard; // handle of the registered USB-7250
 
         /// <summary>
         /// WaitForSingleObject returns this when the event is signaled.
