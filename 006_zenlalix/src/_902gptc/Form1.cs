@@ -56,7 +56,7 @@ namespace _902gptc
 		ushort m_wSrcCtrl;		// GPTC gated
 		ushort m_wPolCtrl;		// Ploarity.
 		uint m_dwLReg1_Val;
-		uint m_dwLReg2_Va1;
+		uint m_dwLReg2_Val;
 		ushort m_GPTCMode;
 		uint m_dwPulseCount;
 
@@ -210,12 +210,12 @@ namespace _902gptc
 					m_GPTCMode = 11;
 					m_wSrcCtrl = 2;
 					m_dwLReg1_Val = 20000000;
-					m_dwLReg2_Va1 = 60000000;
+					m_dwLReg2_Val = 60000000;
 					// This is the high part's share of the period in percent: 60000000 /
 					// (20000000 + 60000000) * 100 = 75%.
-					dDutyCycle =((double)m_dwLReg2_Va1) / (m_dwLReg1_Val + m_dwLReg2_Va1) * 100;
+					dDutyCycle =((double)m_dwLReg2_Val) / (m_dwLReg1_Val + m_dwLReg2_Val) * 100;
 					// 80000000 / (20000000 + 60000000) = 1 Hz, again divided as uint.
-					dOutFreq = TIMEBASE/(m_dwLReg1_Val + m_dwLReg2_Va1);	// Freq. = clock rate /(period + hi_period)
+					dOutFreq = TIMEBASE/(m_dwLReg1_Val + m_dwLReg2_Val);	// Freq. = clock rate /(period + hi_period)
 					TextBox6.Text = String.Format("Out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train will be generated ...", dOutFreq, dDutyCycle);
 					TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin while GATED pin is high.";
 					break;
@@ -224,9 +224,9 @@ namespace _902gptc
 					m_GPTCMode = 10;
 					m_wSrcCtrl = 2;
 					m_dwLReg1_Val = 20000000;
-					m_dwLReg2_Va1 = 60000000;
-					dDutyCycle =((double)m_dwLReg2_Va1) / (m_dwLReg1_Val + m_dwLReg2_Va1) * 100;
-					dOutFreq = TIMEBASE/(m_dwLReg1_Val + m_dwLReg2_Va1);	// Freq. = clock rate /(period + hi_period)
+					m_dwLReg2_Val = 60000000;
+					dDutyCycle =((double)m_dwLReg2_Val) / (m_dwLReg1_Val + m_dwLReg2_Val) * 100;
+					dOutFreq = TIMEBASE/(m_dwLReg1_Val + m_dwLReg2_Val);	// Freq. = clock rate /(period + hi_period)
 					TextBox6.Text = String.Format("Wait trigger to generate, out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train...", dOutFreq, dDutyCycle);
 					TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin if trigger is comming from GPTC/GATED pin.";
 					break;
@@ -243,7 +243,7 @@ namespace _902gptc
 			//-------------------------------------------
 
 			m_dwLReg1_Val = 0x7fffffff;
-			m_dwLReg2_Va1 = 0;
+			m_dwLReg2_Val = 0;
 
 			m_wSrcCtrl = 0;	// GPTC/GTAED.
 			m_wPolCtrl = 0;	// rising edge.
@@ -264,7 +264,7 @@ namespace _902gptc
 			//--------------------------------------------
 
 			m_dwLReg1_Val = 0;
-			m_dwLReg2_Va1 = 0;
+			m_dwLReg2_Val = 0;
 
 			m_wSrcCtrl = 0;	// GPTC/GTAED.
 			m_wPolCtrl = 0;	// rising edge.
@@ -285,7 +285,7 @@ namespace _902gptc
 			//-------------------------------------------
 
 			m_dwLReg1_Val = 40000000;
-			m_dwLReg2_Va1 = 0;
+			m_dwLReg2_Val = 0;
 
 			m_wSrcCtrl = 0;	// GPTC/GTAED.
 			m_wPolCtrl = 0;	// rising edge.
@@ -306,7 +306,7 @@ namespace _902gptc
 			//-------------------------------------------
 
 			m_dwLReg1_Val = 0;
-			m_dwLReg2_Va1 = 0;
+			m_dwLReg2_Val = 0;
 
 			m_wSrcCtrl = 0;	// GPTC/GTAED.
 			m_wPolCtrl = 0;	// rising edge.
@@ -458,7 +458,7 @@ namespace _902gptc
 				// Mode 1 parameters are loaded here instead of being taken from the fields,
 				// because all four blocks share m_GPTCMode and the register values.
 				m_dwLReg1_Val = 0x7fffffff;
-				m_dwLReg2_Va1 = 0;
+				m_dwLReg2_Val = 0;
 
 				m_wSrcCtrl = 0;	// GPTC/GTAED.
 				m_wPolCtrl = 0;	// rising edge.
@@ -468,7 +468,7 @@ namespace _902gptc
 
 				// Setup, disable, then enable counting. Each step stops at the first negative
 				// status, so later calls are made only after the earlier ones succeeded.
-				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount);
+				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount);
 				if( dwStatus < 0 )
 				{
 					System.Windows.Forms.MessageBox.Show(String.Format("UD_GPTC_Setup Error: {0}", dwStatus));
@@ -511,7 +511,7 @@ namespace _902gptc
 			}
 			else
 			{
-				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount);
+				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount);
 				if( dwStatus < 0 )
 				{
 					System.Windows.Forms.MessageBox.Show(String.Format("GPTC_Setup Error: {0}", dwStatus));
@@ -555,7 +555,7 @@ namespace _902gptc
 			{
 				// Uses whatever mode and register values the radio button and ComboBox3 last left
 				// in the shared fields.
-				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount);
+				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount);
 				if( dwStatus < 0 )
 				{
 					System.Windows.Forms.MessageBox.Show(String.Format("GPTC_Setup Error: {0}", dwStatus));
@@ -590,7 +590,7 @@ namespace _902gptc
 			{
 				// m_GPTCMode is only set by ComboBox4 for this block. RadioButton4 does not choose
 				// a mode itself.
-				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount);
+				dwStatus = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount);
 				if( dwStatus < 0 )
 				{
 					System.Windows.Forms.MessageBox.Show(String.Format("GPTC_Setup Error: {0}", dwStatus));

@@ -20,7 +20,7 @@ Public Class Form1
     Dim m_wSrcCtrl As UInteger
     Dim m_wPolCtrl As UInteger
     Dim m_dwLReg1_Val As UInteger
-    Dim m_dwLReg2_Va1 As UInteger
+    Dim m_dwLReg2_Val As UInteger
     Dim m_GPTCMode As UInteger
     Dim m_dwPulseCount As UInteger
     ''' <summary>
@@ -120,11 +120,11 @@ Public Class Form1
                 m_GPTCMode = 11              'GPTC_CLK_IN_PWM_GEN_PULSE_TRAIN_REL_GATE,
                 m_wSrcCtrl = 2               'GPTC_CLK_SRC_EXTCLK Defult
                 m_dwLReg1_Val = 20000000
-                m_dwLReg2_Va1 = 60000000
-                ' The high part is m_dwLReg2_Va1 out of the whole period. Example: 60,000,000 /
+                m_dwLReg2_Val = 60000000
+                ' The high part is m_dwLReg2_Val out of the whole period. Example: 60,000,000 /
                 ' (20,000,000 + 60,000,000) * 100 = 75%, and 80,000,000 / 80,000,000 = 1 Hz.
-                DutyCycle = m_dwLReg2_Va1 / (m_dwLReg1_Val + m_dwLReg2_Va1) * 100
-                OutRate = TIMEBASE / (m_dwLReg1_Val + m_dwLReg2_Va1)
+                DutyCycle = m_dwLReg2_Val / (m_dwLReg1_Val + m_dwLReg2_Val) * 100
+                OutRate = TIMEBASE / (m_dwLReg1_Val + m_dwLReg2_Val)
                 TextBox6.Text = String.Format("Out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train will be generated ...", OutRate, DutyCycle)
                 TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin while GATED pin is high."
 
@@ -133,9 +133,9 @@ Public Class Form1
                 m_GPTCMode = 10                'GPTC_CLK_IN_PWM_GEN_PULSE_TRAIN_REL_TRG_LOOP_SINGLE_LOAD,
                 m_wSrcCtrl = 2                 'GPTC_CLK_SRC_EXTCLK Defult
                 m_dwLReg1_Val = 20000000
-                m_dwLReg2_Va1 = 60000000
-                DutyCycle = m_dwLReg2_Va1 / (m_dwLReg1_Val + m_dwLReg2_Va1) * 100
-                OutRate = TIMEBASE / (m_dwLReg1_Val + m_dwLReg2_Va1)
+                m_dwLReg2_Val = 60000000
+                DutyCycle = m_dwLReg2_Val / (m_dwLReg1_Val + m_dwLReg2_Val) * 100
+                OutRate = TIMEBASE / (m_dwLReg1_Val + m_dwLReg2_Val)
                 TextBox6.Text = String.Format("Wait trigger to generate, out rate: {0:n6} Hz, duty cycle: {1:n2}%, pulse train...", OutRate, DutyCycle)
                 TextBox7.Text = "Generate PWM pulse train to GPTC/OUT pin if trigger is comming from GPTC/GATED pin."
         End Select
@@ -216,7 +216,7 @@ Public Class Form1
     ''' </summary>
     Private Sub RadioButton1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.CheckedChanged
         m_dwLReg1_Val = &H7FFFFFFF
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
 
@@ -229,7 +229,7 @@ Public Class Form1
 
     Private Sub RadioButton2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton2.CheckedChanged
         m_dwLReg1_Val = 0
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
 
@@ -246,7 +246,7 @@ Public Class Form1
         ' This must be set before SelectedIndex below, because the ComboBox3 handler reads it to
         ' build its text.
         m_dwLReg1_Val = 40000000
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
 
@@ -261,7 +261,7 @@ Public Class Form1
     Private Sub RadioButton4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton4.CheckedChanged
 
         m_dwLReg1_Val = 0
-        m_dwLReg2_Va1 = 0
+        m_dwLReg2_Val = 0
         m_wSrcCtrl = 0
         m_wPolCtrl = 0
         m_dwPulseCount = 1
@@ -289,7 +289,7 @@ Public Class Form1
             ' Event counting always reloads these values here, whatever an earlier handler set.
             ' &H7FFFFFFF matches the initial count shown in TextBox1 at load.
             m_dwLReg1_Val = &H7FFFFFFF
-            m_dwLReg2_Va1 = 0
+            m_dwLReg2_Val = 0
             m_wSrcCtrl = 0
             m_wPolCtrl = 0
 
@@ -299,7 +299,7 @@ Public Class Form1
 
             ' The order is setup, then the control calls. A failed step returns before the running
             ' flag is set, so the next click tries to start again.
-            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If (ret < 0) Then
                 MessageBox.Show(String.Format("UD_GPTC_Setup Error: {0}", ret))
                 Return
@@ -338,7 +338,7 @@ Public Class Form1
         Else
             ' This uses whatever mode and register values the measurement selector left in the
             ' fields.
-            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If (ret < 0) Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", ret))
                 Return
@@ -370,7 +370,7 @@ Public Class Form1
             m_bRunning2 = 0
             Button3.Text = "Start"
         Else
-            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If (ret < 0) Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", ret))
                 Return
@@ -397,7 +397,7 @@ Public Class Form1
             Button4.Text = "Start"
         Else
 
-            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Va1, m_dwPulseCount)
+            ret = USBDASK.UD_GPTC_Setup(m_hCard, m_wGPTCNo, m_GPTCMode, m_wSrcCtrl, m_wPolCtrl, m_dwLReg1_Val, m_dwLReg2_Val, m_dwPulseCount)
             If (ret < 0) Then
                 MessageBox.Show(String.Format("GPTC_Setup Error: {0}", ret))
                 Return
