@@ -96,12 +96,9 @@ namespace _902gptc
 
 		private void ComboBox1_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
-			int i;
-
-			i = ComboBox1.SelectedIndex;
 			// The list offers only GPTC#0 and GPTC#2, so index 1 maps to counter 2. Any other
 			// index leaves the current counter unchanged.
-			switch( i )
+			switch( ComboBox1.SelectedIndex )
 			{
 				default:	break;
 				case 0: // GPTC#0.
@@ -116,12 +113,9 @@ namespace _902gptc
 
 		private void ComboBox2_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
-			int i;
-
-			i = ComboBox2.SelectedIndex;
 			// Mode codes are 2 = period, 3 = width and 9 = edge separation. GPTC_Major_Process1
 			// picks its result label by these same codes.
-			switch( i )
+			switch( ComboBox2.SelectedIndex )
 			{
 				default:	break;
 				case 0:// Measure pulse period of a pulse from GPTC/GTAED pin.
@@ -147,13 +141,11 @@ namespace _902gptc
 		private void ComboBox3_SelectedIndexChanged(object sender, System.EventArgs e)
 		{
 			uint uiTms;
-			int i;
 
 			// Assume 80MHz reference clock
 			uiTms = (m_dwLReg1_Val + m_dwLReg1_Val) / TIMEBASE;		// Pulse width Tms
 
-			i = ComboBox3.SelectedIndex;
-			switch( i )
+			switch( ComboBox3.SelectedIndex )
 			{
 				default:	break;
 				case 0:// 	Single Gated Pulse Generation
