@@ -8,13 +8,13 @@ namespace UD7250
 {
     public partial class CardIDDlg : Form
     {
-        /// <summary>
-        /// Disposed with the form by DisposeComponents; null means there is nothing to dispose.
-        /// </summary>
         private ComboBox cbID;
         private Label label1;
         private Button btnOK;
         private Button btmCANCEL;
+        /// <summary>
+        /// Disposed with the form by DisposeComponents; null means there is nothing to dispose.
+        /// </summary>
         private Container components;
         
         public CardIDDlg()
@@ -34,10 +34,9 @@ namespace UD7250
 
         private void DisposeComponents()
         {
-            Container container = this.components;
-            if (container == null)
+            if (this.components == null)
                 return;
-            container.Dispose();
+            this.components.Dispose();
         }
 
         private void InitializeComponent()
@@ -80,10 +79,10 @@ namespace UD7250
             this.AutoScaleMode = AutoScaleMode.Font;
             this.CancelButton = this.btmCANCEL;
             this.ClientSize = new Size(292, 136);
-            this.Controls.Add((Control)this.btmCANCEL);
-            this.Controls.Add((Control)this.btnOK);
-            this.Controls.Add((Control)this.label1);
-            this.Controls.Add((Control)this.cbID);
+            this.Controls.Add(this.btmCANCEL);
+            this.Controls.Add(this.btnOK);
+            this.Controls.Add(this.label1);
+            this.Controls.Add(this.cbID);
             this.FormBorderStyle = FormBorderStyle.FixedDialog;
             this.MaximizeBox = false;
             this.MinimizeBox = false;
