@@ -2,9 +2,6 @@ using System;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
-using System.Runtime.InteropServices;
-
-using UD7250;
 
 namespace UD7250
 {
@@ -159,10 +156,10 @@ namespace UD7250
         }
 
         /// <summary>
-        /// The parameter is marshalled as a one-byte bool. Components are disposed only on an
-        /// explicit dispose, and base.Dispose runs in finally even if that throws.
+        /// Components are disposed only on an explicit dispose, and base.Dispose runs in finally
+        /// even if that throws.
         /// </summary>
-        protected override void Dispose([MarshalAs(UnmanagedType.U1)] bool disposing)
+        protected override void Dispose(bool disposing)
         {
             try
             {
