@@ -1706,35 +1706,35 @@ namespace UD7250
         }
         private void btnWriteLine_Click(object sender, System.EventArgs e)
         {
-            ushort writePortValue;
+            ushort lineValue;
             UD_ERR udErr;
 
             // Writes one relay per call, in order 0 to 7, so the outputs change one at a time
             // instead of all at once as with Write Port. A failure on one line does not stop the
             // rest.
-            writePortValue = Convert.ToUInt16(RelayControl0.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 0, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl0.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 0, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl1.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 1, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl1.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 1, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl2.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 2, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl2.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 2, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl3.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 3, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl3.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 3, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl4.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 4, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl4.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 4, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl5.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 5, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl5.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 5, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl6.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 6, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl6.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 6, lineValue); 
 
-            writePortValue = Convert.ToUInt16(RelayControl7.Checked);
-            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 7, writePortValue); 
+            lineValue = Convert.ToUInt16(RelayControl7.Checked);
+            udErr = Module1.UD_DO_WriteLine(Module1.hCard, 0, 7, lineValue); 
         }
         private void btnCtr0_Click(object sender, System.EventArgs e)
         {
