@@ -33,7 +33,7 @@ namespace RuntimeSupport
                 // Prepared now so the handler is ready to run inside the constrained region at
                 // unload.
                 RuntimeHelpers.PrepareDelegate(handler);
-                this.Push((object)handler);
+                this.Push(handler);
             }
             finally
             {
