@@ -61,28 +61,28 @@ Public Class Form1
     End Sub
 
     Private Sub ComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox3.SelectedIndexChanged
-        Dim OutRate As UInteger
-        ' OutRate is a UInteger, so the Double quotient is rounded to whole seconds before it is
+        Dim PulsePeriod As UInteger
+        ' PulsePeriod is a UInteger, so the Double quotient is rounded to whole seconds before it is
         ' shown. Example: m_dwLReg1_Val = 40,000,000 gives 80,000,000 / 80,000,000 = 1 sec.
-        OutRate = (m_dwLReg1_Val + m_dwLReg1_Val) / TIMEBASE
+        PulsePeriod = (m_dwLReg1_Val + m_dwLReg1_Val) / TIMEBASE
 
         Select Case ComboBox3.SelectedIndex
             Case 0   'Single Gated Pulse Generation
-                TextBox3.Text = String.Format("A {0:n6} sec. period pulse will be generated while GATED is high...", OutRate)
+                TextBox3.Text = String.Format("A {0:n6} sec. period pulse will be generated while GATED is high...", PulsePeriod)
                 m_GPTCMode = 4       'GPTC_CLK_IN_SINGLE_PULSE_DUAL_REL_GATE
                 m_wSrcCtrl = 2            'GPTC_CLK_SRC_EXTCLK Defult
                 TextBox5.Text = "Generate pulse to GPTC out pin while GATED pin is high."
 
             Case 1
                 'Single Pulse Generation with trigger
-                TextBox3.Text = String.Format("Wait trigger to generate a {0:n6} sec. period pulse...", OutRate)
+                TextBox3.Text = String.Format("Wait trigger to generate a {0:n6} sec. period pulse...", PulsePeriod)
                 m_GPTCMode = 5       'GPTC_CLK_IN_SINGLE_PULSE_DUAL_REL_TRG_SINGLE_LOAD
                 m_wSrcCtrl = 2            'GPTC_CLK_SRC_EXTCLK Defult
                 TextBox5.Text = "Generate pulse to GPTC out pin if trigger is comming from GATED pin."
 
             Case 2
                 'Single Pulse Generation with Re-trigger
-                TextBox3.Text = String.Format("Wait retrigger to generate a {0:n6} sec. period pulse...", OutRate)
+                TextBox3.Text = String.Format("Wait retrigger to generate a {0:n6} sec. period pulse...", PulsePeriod)
                 m_GPTCMode = 6       'GPTC_CLK_IN_SINGLE_PULSE_DUAL_REL_TRG_LOOP_LOAD
                 m_wSrcCtrl = 2            'GPTC_CLK_SRC_EXTCLK Defult
                 TextBox5.Text = "Generate pulse to GPTC out pin if a trigger is comming from GATED pin."
