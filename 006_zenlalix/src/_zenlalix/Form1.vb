@@ -471,8 +471,8 @@ Public Class Form1
         Dim DialogCard As Object = New DialogCard()
         Dim ret As Int16
         DialogCard.ShowDialog()
-        wSelModuleType = CType(DialogCard.GetCardType(), UShort)
-        wSelModuleID = CType(DialogCard.GetCardID(), UShort)
+        wSelModuleType = DialogCard.GetCardType()
+        wSelModuleID = DialogCard.GetCardID()
         If (wSelModuleID = &HFFFF) Then
             End
         End If
@@ -486,7 +486,7 @@ Public Class Form1
             End
         End If
         ' ret is known to be non-negative here, so the conversion to UInteger keeps its value.
-        m_hCard = CType(ret, UInteger)
+        m_hCard = ret
 
         USBDASK.UD_DIO_1902_Config(m_hCard, 1, 16)
 
