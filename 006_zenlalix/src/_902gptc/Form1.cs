@@ -283,8 +283,8 @@ namespace _902gptc
 			m_wPolCtrl = 0;	// rising edge.
 
 			m_GPTCMode = 2;
-			// If the index changes, ComboBox3_SelectedIndexChanged replaces the mode 2 set above
-			// with 4.
+			// ComboBox3_SelectedIndexChanged, raised here if the index changes and called below in
+			// any case, replaces the mode 2 set above with 4.
 			ComboBox3.SelectedIndex = 0;
 
 			Update_UI(2);
