@@ -106,7 +106,7 @@ Public Class Form1
     ''' within ±8388608.
     ''' </summary>
     Private Sub UIntCastInt(ByVal dwUINT As UInt32, ByRef dwINT As Int32)
-        If (dwUINT > 2147483647) Then
+        If (dwUINT > Int32.MaxValue) Then
             dwUINT -= 1
             Dim inverted As Int32 = Not dwUINT
             dwINT = 0 - inverted
