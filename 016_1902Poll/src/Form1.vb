@@ -154,14 +154,13 @@ Public Class Form1
         newPointArray(0).X = wIndex_X
 
         ' get the new data point
+        Dim hAiBuf As GCHandle = GCHandle.Alloc(AiBuf, GCHandleType.Pinned)
         For ChanIndex = 0 To wSelectedChans - 1
             ' Byte offset into AiBuf: channel 3 reads bytes 6 and 7, the last sample.
             idx = ChanIndex * dwDataByte ' offset for each channel
 
             ' The sample is read as signed, so a reading of 0 sits on the centre line.
-            Dim hAiBuf As GCHandle = GCHandle.Alloc(AiBuf, GCHandleType.Pinned)
             Yvalue = Marshal.ReadInt16(hAiBuf.AddrOfPinnedObject(), idx)      ' buffer data variable
-            hAiBuf.Free()
             newPointArray(0).Y = YBias - (Yvalue * YScale)
 
             If (wIndex_X > 0) Then      ' wIndex_X =0 means the new point is the first point.  No line can be drawn with only one point
@@ -180,6 +179,7 @@ Public Class Form1
             ' Kept per channel so the next tick's line starts where this one ended.
             OldPointArray(ChanIndex) = newPointArray(0)
         Next
+        hAiBuf.Free()
 
     End Sub
 
