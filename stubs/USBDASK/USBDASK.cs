@@ -138,7 +138,7 @@ public class USBDASK
     {
         lock (sync)
         {
-            SimCard card = CardNumber < MaxHandles ? handles[CardNumber] : null;
+            SimCard card = Card(CardNumber);
             return card == null ? ErrorInvalidCardHandle : body(card);
         }
     }
@@ -618,6 +618,9 @@ public class USBDASK
         return ai.DoubleBuffer ? (uint)Math.Min(samples, uint.MaxValue) : (uint)Math.Min(samples, ai.Count);
     }
 
+    // Whether the half that the double buffer writes next is full.
+    static bool HalfFull(Acquisition ai) => Acquired(ai) / ai.Count > ai.NextHalf;
+
     // Moves samples [from, to) of the stream into the buffer, or appends them to the file.
     static void Move(SimCard card, Acquisition ai, uint from, uint to)
     {
@@ -689,7 +692,7 @@ public class USBDASK
             Acquisition ai = card.AI;
             if (ai == null || !ai.DoubleBuffer)
                 return ErrorInvalidParameter;
-            ready = (byte)(Acquired(ai) / ai.Count > ai.NextHalf ? 1 : 0);
+            ready = (byte)(HalfFull(ai) ? 1 : 0);
             half = (byte)(ai.NextHalf % 2);
             return NoError;
         });
@@ -706,7 +709,7 @@ public class USBDASK
             Acquisition ai = card.AI;
             if (ai == null || !ai.DoubleBuffer)
                 return ErrorInvalidParameter;
-            if (Acquired(ai) / ai.Count > ai.NextHalf)
+            if (HalfFull(ai))
             {
                 Move(card, ai, ai.NextHalf * ai.Count, (ai.NextHalf + 1) * ai.Count);
                 ai.NextHalf++;
